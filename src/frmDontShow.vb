@@ -91,9 +91,8 @@ Err_Proc:
         Dim i As Short
 
         MsgStr = strTitle & "："
-        ' The loop stops at UBound-1, so the last element of bytData is never shown. Each byte is
-        ' padded to two hex digits, so &HA becomes 0A.
-        For i = 0 To UBound(bytData) - 1
+        ' Every byte is shown, padded to two hex digits, so &HA becomes 0A.
+        For i = 0 To UBound(bytData)
             MsgStr = MsgStr & VB.Right(("0" & Hex(bytData(i))), 2)
         Next i
 

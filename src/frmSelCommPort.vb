@@ -18,9 +18,10 @@ Friend Class frmSelCommPort
         ' Index 0 is the prompt entry, so nothing is saved unless a real port is chosen.
         If cmbPortName.SelectedIndex <> 0 Then
             useComName = cmbPortName.SelectedItem
-            ' Drops the "COM" prefix, so "COM12" gives "12".
+            ' Drops the "COM" prefix, so "COM12" gives 12. A name that is not COMn, such as
+            ' /dev/ttyUSB0, has no number (-1); the transfer opens useComName itself.
             Dim strComNum As String = useComName.Substring(3)
-            useComNo = strComNum
+            If IsNumeric(strComNum) Then useComNo = strComNum Else useComNo = -1
             Dim Sjis As System.Text.Encoding = System.Text.Encoding.GetEncoding("Shift_Jis")
             Dim file As New IO.StreamWriter(My.Application.Info.DirectoryPath.ToString & "\COM.txt", False, Sjis)
             ' The name is written without a line break, because the loaded text must equal a list

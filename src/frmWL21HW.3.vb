@@ -25,7 +25,7 @@ Partial Friend Class frmWL21HW
         M_slstProvider.Duplicates = CStringList.TDuplicates.dupError
         ' Count applies to the section just assigned. An empty or missing section gives 0, the
         ' loop is skipped, and the list stays empty.
-        iTelCount = oIniFile.Count
+        iTelCount = oIniFile.KeyCount(-1, oIniFile.Section)
         For i = 0 To iTelCount - 1
             ' The key name is looked up by position i within the section and is then used to fetch
             ' its value.
@@ -42,7 +42,7 @@ Partial Friend Class frmWL21HW
         ' [会社情報] is read from the same file already loaded in oIniFile; only Section changes.
         M_slstProvCenter = New CStringList
         M_slstProvider.Duplicates = CStringList.TDuplicates.dupError
-        iTelCount = oIniFile.Count
+        iTelCount = oIniFile.KeyCount(-1, oIniFile.Section)
         For i = 0 To iTelCount - 1
             sWk = oIniFile.GetKey(oIniFile.Section, i)
             sTelList = oIniFile.GetString(sWk, "")
@@ -51,6 +51,45 @@ Partial Friend Class frmWL21HW
         ' As above, sorting is applied after loading.
         M_slstProvCenter.Sorted = True
     End Sub
+
+    ''' <summary> メールセンター一覧の読み込み </summary>
+    ''' <remarks>[センター情報Ａ/Ｄ]を「G_slstCenterList」、[センター説明]を「G_slstCenterNotes」に読み込み
+    ''' </remarks>
+    Private Sub ReadMailCenterList()
+        Dim oIniFile As New Cls_Ini
+        oIniFile.Path = GetCfgFileName()
+        oIniFile.Read()
+        G_slstCenterList = ReadSectionList(oIniFile, IIf(G_intEditWlType = WL21HWA, GSTR_CENTER_INFO_A_SECTION, GSTR_CENTER_INFO_D_SECTION))
+        G_slstCenterNotes = ReadSectionList(oIniFile, GSTR_CENTER_NOTES_SECTION)
+    End Sub
+
+    ''' <summary> 質問事項一覧の読み込み </summary>
+    ''' <remarks>[留守番情報Ａ/Ｄ]を「G_slstAnswerList」、[留守番説明Ａ/Ｄ]を「G_slstAnswerNotes」に読み込み
+    ''' </remarks>
+    Private Sub ReadAnswerList()
+        Dim oIniFile As New Cls_Ini
+        oIniFile.Path = GetCfgFileName()
+        oIniFile.Read()
+        If G_intEditWlType = WL21HWA Then
+            G_slstAnswerList = ReadSectionList(oIniFile, GSTR_ANSWER_INFO_A_SECTION)
+            G_slstAnswerNotes = ReadSectionList(oIniFile, GSTR_ANSWER_NOTES_A_SECTION)
+        Else
+            G_slstAnswerList = ReadSectionList(oIniFile, GSTR_ANSWER_INFO_D_SECTION)
+            G_slstAnswerNotes = ReadSectionList(oIniFile, GSTR_ANSWER_NOTES_D_SECTION)
+        End If
+    End Sub
+
+    ''' <summary> セクションの一覧をキー順に読み込み（キー名が文字列、値がオブジェクト） </summary>
+    Private Function ReadSectionList(ByVal oIniFile As Cls_Ini, ByVal sSection As String) As CStringList
+        Dim i As Short
+        Dim sWk As String
+        ReadSectionList = New CStringList
+        oIniFile.Section = sSection
+        For i = 0 To oIniFile.KeyCount(-1, sSection) - 1
+            sWk = oIniFile.GetKey(sSection, i)
+            ReadSectionList.AddObject(sWk, oIniFile.GetString(sWk, ""))
+        Next
+    End Function
 
     ''' <summary> 登録不可一覧の読み込み </summary>
     ''' <remarks>[登録不可番号]を「G_slstIgnoreList」に読み込み
@@ -66,7 +105,7 @@ Partial Friend Class frmWL21HW
         oIniFile.Section = "登録不可番号"
         ' The list is rebuilt on every call.
         G_slstIgnoreList = New CStringList
-        iCount = oIniFile.Count
+        iCount = oIniFile.KeyCount(-1, oIniFile.Section)
         For i = 0 To iCount - 1
             ' Only the value is kept. The key name serves solely to look the value up, so keys can
             ' be named freely.

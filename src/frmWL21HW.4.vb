@@ -574,6 +574,22 @@ Err_Renamed:
 
     End Sub
 	
+	''' <summary>
+	''' ファイル履歴 (mnuFileRef) のクリック：そのファイルを開く。
+	''' </summary>
+	Public Sub mnuFileRef_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileRef.Click
+		Dim sFile As String
+		' DoFileOpen takes the name ByRef and AddFileHistory reorders the list, so the name is
+		' copied out of M_slstFileHistory first.
+		sFile = M_slstFileHistory(mnuFileRef.GetIndex(eventSender))
+		If updateConfigFile() = -1 Then Exit Sub
+		If DoFileOpen(sFile) Then
+			UpdateControls()
+		Else
+			MsgBox(sFile & "は開けませんでした", MsgBoxStyle.Exclamation, "WL21N設定")
+		End If
+	End Sub
+	
 	Public Sub mnuSelPort_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSelPort.Click
 		
 		frmSelCommPort.ShowDialog()

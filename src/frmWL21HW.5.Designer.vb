@@ -470,6 +470,11 @@ Partial Class frmWL21HW
 		Me.TabStrip1.Location = New System.Drawing.Point(0, 95)
 		Me.TabStrip1.Name = "TabStrip1"
 		Me.TabStrip1.OcxState = CType(resources.GetObject("TabStrip1.OcxState"), System.Windows.Forms.AxHost.State)
+		Me.TabStrip1.Tabs.Add(, , "全体の設定")
+		Me.TabStrip1.Tabs.Add(, , "通報先の設定(音声)")
+		Me.TabStrip1.Tabs.Add(, , "通報先の設定(SMS)")
+		Me.TabStrip1.Tabs.Add(, , "メッセージの設定")
+		Me.TabStrip1.Tabs.Add(, , "装置情報")
 		Me.TabStrip1.Size = New System.Drawing.Size(793, 479)
 		Me.TabStrip1.TabIndex = 0
 		Me.lblVersion.BackColor = System.Drawing.SystemColors.Control

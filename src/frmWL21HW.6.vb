@@ -205,8 +205,8 @@ Partial Friend Class frmWL21HW
 		Me.Visible = False                          '自身を非表示
 		' The flag must be set before ShowDialog, which blocks until the dialog closes. This
 		' handler does not make the form visible again.
-		frmSendData21.M_IsReadMode = True           '読込モードで移行
-		frmSendData21.ShowDialog()                  'SendDataFormを前面モードで移行
+		frmSendData21w.M_IsReadMode = True           '読込モードで移行
+		frmSendData21w.ShowDialog()                  'SendDataFormを前面モードで移行
 	End Sub
 	
 	'**********************************************************************************
@@ -421,10 +421,6 @@ Partial Friend Class frmWL21HW
 			txtJidouNo(intCnt1 - 1).Enabled = False
 		Next 
 		Call UpdateControls()
-	End Sub
-	
-	Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		debug1.ShowDialog()
 	End Sub
 	
 	'**********************************************************************************

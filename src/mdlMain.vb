@@ -46,6 +46,9 @@ Module mdlMain
 
         G_strEditFileName = ""
 
+        'システムログを読み込む（診断画面のログ欄に表示される）
+        Call ClearSysLogFile()
+
         'ﾗﾎﾞﾏｼﾝに送る文字列定義を読む
         Call ReadTransCodes()
 

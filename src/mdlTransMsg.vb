@@ -40,7 +40,7 @@ Module mdlTransMsg
 		G_slstFreeDisp.CaseSensitive = True '大文字と小文字は区別する
 		' An empty section gives zero records, which leaves both lists empty so every lookup
 		' against them fails.
-		intCity = ini.Item(-1, ini.Section) 'レコードの数
+		intCity = ini.KeyCount(-1, ini.Section) 'レコードの数
 		intCnt = 0
 		For i = intCnt To intCity - 1
 			strKey = ini.GetKey(ini.Section, i)
@@ -85,7 +85,7 @@ Module mdlTransMsg
 		G_slstExFreeMes.CaseSensitive = True '大文字と小文字は区別する
 		G_slstExFreeDisp.Duplicates = CStringList.TDuplicates.dupError 'リストは重複を許可しない
 		G_slstExFreeDisp.CaseSensitive = True '大文字と小文字は区別する
-		intCity = ini.Item(-1, ini.Section) 'レコードの数
+		intCity = ini.KeyCount(-1, ini.Section) 'レコードの数
 		intCnt = 0
 		For i = intCnt To intCity - 1
 			strKey = ini.GetKey(ini.Section, i)

@@ -228,7 +228,15 @@ Module mdlWL100FileIO
 	Public G_strTipVersion As String
 	
 	'ファイルコピーのためのAPI
-	Private Declare Function SHFileOperation Lib "shell32.dll" Alias "SHFileOperation" (ByRef lpFileOp As SHFILEOPSTRUCT) As Integer
+	''' <summary>
+	''' Stands in for shell32's SHFileOperation, which can't be had here: FO_COPY copies the first
+	''' file of pFrom to the first name of pTo, overwriting it. Returns 0 on success.
+	''' </summary>
+	Private Function SHFileOperation(ByRef lpFileOp As SHFILEOPSTRUCT) As Integer
+		If lpFileOp.wFunc <> FO_COPY Then Return 1
+		System.IO.File.Copy(System.Runtime.InteropServices.Marshal.PtrToStringAnsi(lpFileOp.pFrom), System.Runtime.InteropServices.Marshal.PtrToStringAnsi(lpFileOp.pTo), True)
+		Return 0
+	End Function
 	''' <summary>
 	''' Layout must match the Win32 SHFILEOPSTRUCT passed to SHFileOperation. fAnyOperationsAborted
 	''' is marshaled as a 4-byte BOOL.
