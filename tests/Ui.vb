@@ -66,6 +66,11 @@ Friend Module Ui
         End Get
     End Property
 
+    ''' <summary>A click on the control, as the user gives it.</summary>
+    Public Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Starts the form over with new settings, without the question about saving.</summary>
     Public Sub NewSettings()
         WL21HWCfgCopy(udtWL21HWNowCfg, udtWL21HWOldCfg)
@@ -80,7 +85,13 @@ Friend Module Ui
                 Messages.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)) & " " & MessageBoxText(f))
                 f.DialogResult = MessageAnswer
             ElseIf TypeOf f Is frmSendData21w AndAlso f.Visible AndAlso DirectCast(f, frmSendData21w).cmdNext.Enabled Then
-                DirectCast(f, frmSendData21w).cmdNext.PerformClick()
+                ' Clicked after this tick returns, so that the dialogs it opens are answered too.
+                Dim nextButton As Button = DirectCast(f, frmSendData21w).cmdNext
+                nextButton.Enabled = False
+                f.BeginInvoke(Sub()
+                                  nextButton.Enabled = True
+                                  nextButton.PerformClick()
+                              End Sub)
             End If
         Next
     End Sub
