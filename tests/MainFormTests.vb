@@ -4,6 +4,7 @@ Public Class MainFormTests
     Public Sub LoadsWithFiveTabsAndEachTabBringsItsPanelToTheFront()
         Ui.Run(Sub()
                    Dim f = Ui.MainForm
+                   Ui.NewSettings()
                    Assert.StartsWith("非常通報装置 WhiteLock21HWの設定", f.Text)
                    Assert.Equal(5, f.TabStrip1.TabPages.Count)
                    Dim panels As Control() = {f.pnlZentai, f.Picture1(0), f.pnlSMS, f.Picture1(2), f.pnlKakuninn}
