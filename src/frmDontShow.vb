@@ -143,8 +143,11 @@ Err_Proc:
         Dim h As IntPtr, hBrush As Integer
         Dim R As rect
         Dim Ret As Integer
+        ' The Graphics is kept so that its device context is released after the bars are drawn;
+        ' one left taken makes the Graphics fail when it is finalized.
+        Dim g As System.Drawing.Graphics = Picture1.CreateGraphics
 
-        With Picture1.CreateGraphics
+        With g
             h = .GetHdc
         End With
         hBrush = GetStockObject(WHITE_BRUSH)
@@ -162,6 +165,8 @@ Err_Proc:
                 Me.Picture1.CreateGraphics.DrawLine(System.Drawing.Pens.Yellow, R.Left_Renamed, 0, R.Left_Renamed, R.Bottom)
             End With
         Next
+        g.ReleaseHdc(h)
+        g.Dispose()
 
     End Sub
 
