@@ -15,6 +15,7 @@ Friend Class frmSendData21w
 	Private Const MODULE_NAME As String = "frmSendData21w."
 	Private Const STEP_MAX As Short = 3
 	Private Const RECV_TIMEOUT As Integer = 3000
+	Private Const WRITE_ERR_MESS As String = "書き込みできませんでした。" & vbCrLf & "本体との通信が正しく完了しませんでした。"
 	
 	'True : 本体から読込み / False : 本体へ書込み
 	Public M_IsReadMode As Boolean
@@ -131,7 +132,7 @@ Friend Class frmSendData21w
 		
 		If Not blnOK Then
 			frmDontShow.G_viewComuniStatus("書込失敗", "応答が送信内容と一致しません")
-			MsgBox("書き込みできませんでした。" & vbCrLf & "本体との通信が正しく完了しませんでした。", MsgBoxStyle.Exclamation, APPLICATION_TITLE)
+			MsgBox(WRITE_ERR_MESS, MsgBoxStyle.Exclamation, APPLICATION_TITLE)
 			Exit Sub
 		End If
 		frmDontShow.G_viewComuniStatus("書込完了", "")
@@ -172,7 +173,7 @@ Friend Class frmSendData21w
 		Catch ex As Exception
 			frmDontShow.G_viewComuniStatus("通信エラー", ex.Message)
 			If lstRecv.Count > 0 Then frmDontShow.G_viewComuniStatusBytes("受信", lstRecv.ToArray())
-			MsgBox(IIf(M_IsReadMode, G_TUUSINFRR_MESS, "書き込みできませんでした。" & vbCrLf & "本体との通信が正しく完了しませんでした。"), MsgBoxStyle.Exclamation, APPLICATION_TITLE)
+			MsgBox(IIf(M_IsReadMode, G_TUUSINFRR_MESS, WRITE_ERR_MESS), MsgBoxStyle.Exclamation, APPLICATION_TITLE)
 			Return Nothing
 		End Try
 		frmDontShow.G_viewComuniStatusBytes("受信", lstRecv.ToArray())
