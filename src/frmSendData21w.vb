@@ -155,6 +155,7 @@ Friend Class frmSendData21w
 		End If
 		
 		bytSend = System.Text.Encoding.ASCII.GetBytes(strSend)
+		frmDontShow.txtSendValue.Text = Replace(strSend, vbCr, "")
 		Try
 			Using port As New SerialPort(useComName, 9600, Parity.None, 8, StopBits.One)
 				port.Handshake = Handshake.None

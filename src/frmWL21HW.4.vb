@@ -359,14 +359,10 @@ Partial Friend Class frmWL21HW
 	
 	Public Sub mnuEndOfApp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuEndOfApp.Click
 
-		Dim rc As Short
-		' Me.Close raises FormClosing, which calls updateConfigFile a second time.
-		rc = updateConfigFile()
-		If rc <> -1 Then
-			' This is set before Close so that FormClosing also closes frmDontShow.
-			G_blnEndOfApp = True
-			Me.Close()
-		End If
+		' The save question is left to FormClosing, which Me.Close raises.
+		' This is set before Close so that FormClosing also closes frmDontShow.
+		G_blnEndOfApp = True
+		Me.Close()
 		
 	End Sub
 	

@@ -64,6 +64,65 @@ Public Class FileTests
                End Sub)
     End Sub
 
+    Private Shared Function SaveQuestions() As Integer
+        Return Ui.Messages.Where(Function(m) m.Contains("設定内容の変更があります")).Count()
+    End Function
+
+    <Fact>
+    Public Sub NewWithUnsavedChangesAsksAndCancelKeepsThemWhileNoResetsEveryField()
+        Ui.Run(Sub()
+                   Dim f = Ui.MainForm
+                   Ui.NewSettings()
+                   f.txtTelNum(1).Text = "0312345678"
+                   Ui.Click(f.chkIN1_1)
+                   f.txtMessage(1).Text = "テスト警報"
+                   Ui.MessageAnswer = DialogResult.Cancel
+                   f.mnuNewConfigFile.PerformClick()
+                   Assert.Equal(1, SaveQuestions())
+                   Assert.Equal("0312345678", udtWL21HWNowCfg.strTelNumb(1))
+
+                   Ui.MessageAnswer = DialogResult.No
+                   f.mnuNewConfigFile.PerformClick()
+                   Assert.Equal(2, SaveQuestions())
+                   Dim defaults As WL21HW_CFG
+                   defaults.Initialize()
+                   ResetWL21HWCfg(defaults)
+                   ' Messages 11 and 12 have no default (ResetWL21HWCfg sets 1 to 10).
+                   defaults.strSettenInputMsg(11) = udtWL21HWNowCfg.strSettenInputMsg(11)
+                   defaults.strSettenInputMsg(12) = udtWL21HWNowCfg.strSettenInputMsg(12)
+                   WL21HWCfgCopy(defaults, udtWL21HWOldCfg)
+                   Assert.False(UpdateWlCfg())
+                   Assert.Equal({"", "入力１", False}, {f.txtTelNum(1).Text, f.txtMessage(1).Text, f.chkIN1_1.Checked})
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EndWithUnsavedChangesAsksOnceAndNoClosesAndKeepsTheHistory()
+        Ui.Run(Sub()
+                   Dim f = Ui.MainForm
+                   Ui.NewSettings()
+                   Dim cfg = GetIniFileName()
+                   File.Delete(cfg)
+                   CallForm("AddFileHistory", "last.INI")
+                   f.txtTelNum(1).Text = "0312345678"
+                   Ui.MessageAnswer = DialogResult.Cancel
+                   f.mnuEndOfApp.PerformClick()
+                   Assert.Equal(1, SaveQuestions())
+                   Assert.True(f.Visible)
+
+                   Ui.Messages.Clear()
+                   Ui.MessageAnswer = DialogResult.No
+                   f.mnuEndOfApp.PerformClick()
+                   Assert.Equal(1, SaveQuestions())
+                   Assert.True(f.IsDisposed)
+                   Assert.Contains("FILE0=last.INI", File.ReadAllText(cfg))
+
+                   ' The next tests go on with a main form, as after a new start.
+                   G_blnEndOfApp = False
+                   Ui.MainForm.Show()
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub HistoryKeepsTenFilesMostRecentFirstWithoutDuplicatesAndSurvivesARestart()
         Ui.Run(Sub()

@@ -21,6 +21,8 @@ Public Class TransferTests
                    f.mnuSendData.PerformClick()
                    Assert.True(File.Exists(memory), String.Join("|", Ui.Messages))
                    Assert.True(f.Visible)
+                   ' The diagnostics window shows the frame sent: code, count, memory, texts, no CR.
+                   Assert.Matches("^C1[AD]AB" & File.ReadAllLines(memory)(0) & "[0-9A-F,]+\z", WL21HW.My.MyProject.Forms.frmDontShow.txtSendValue.Text)
 
                    Ui.NewSettings()
                    Assert.Equal("", udtWL21HWNowCfg.strTelNumb(1))
@@ -69,6 +71,31 @@ Public Class TransferTests
                    Ui.MainForm.mnuSendData.PerformClick()
                    Assert.Contains(Ui.Messages, Function(m) m.Contains("通報先の電話番号が設定されていません"))
                    Assert.False(Application.OpenForms.OfType(Of frmSendData21w).Any(Function(x) x.Visible))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PortSettingSavesTheChosenPortAndNotThePrompt()
+        Ui.Run(Sub()
+                   Dim comTxt = IO.Path.Combine(WL21HW.My.MyProject.Application.Info.DirectoryPath, "COM.txt")
+                   File.Delete(comTxt)
+                   useComName = "unchanged"
+                   Ui.DialogAnswer = Sub(d) DirectCast(d, frmSelCommPort).cmdOk.PerformClick()
+                   Ui.MainForm.mnuSelPort.PerformClick()
+                   Assert.Equal("unchanged", useComName)
+                   Assert.Equal("", File.ReadAllText(comTxt))
+
+                   Dim listed As New List(Of Object)
+                   Ui.DialogAnswer = Sub(d)
+                                         Dim p = DirectCast(d, frmSelCommPort)
+                                         listed.AddRange(p.cmbPortName.Items.Cast(Of Object))
+                                         p.cmbPortName.SelectedItem = port
+                                         p.cmdOk.PerformClick()
+                                     End Sub
+                   Ui.MainForm.mnuSelPort.PerformClick()
+                   Assert.Contains(port, listed)
+                   Assert.Equal(port, useComName)
+                   Assert.Equal(port, File.ReadAllText(comTxt))
                End Sub)
     End Sub
 

@@ -15,6 +15,8 @@ Friend Module Ui
     Public ReadOnly Messages As New List(Of String)
     ''' <summary>The button a message box is answered with.</summary>
     Public MessageAnswer As DialogResult = DialogResult.OK
+    ''' <summary>Run once on the next other modal dialog that opens, after this tick returns.</summary>
+    Public DialogAnswer As Action(Of Form)
 
     Public Sub Run(ByVal action As Action)
         SyncLock lock
@@ -92,6 +94,10 @@ Friend Module Ui
                                   nextButton.Enabled = True
                                   nextButton.PerformClick()
                               End Sub)
+            ElseIf f.Modal AndAlso f.Visible AndAlso DialogAnswer IsNot Nothing Then
+                Dim answer = DialogAnswer
+                DialogAnswer = Nothing
+                f.BeginInvoke(Sub() answer(f))
             End If
         Next
     End Sub

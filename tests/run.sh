@@ -20,13 +20,16 @@ rm -f "$WL21_DEVICE_MEMORY"
 bash "$root/stubs/device.sh" >"$out/device.log" 2>&1 & pids+=($!)
 for _ in $(seq 1 120); do [ -e "$WL21_PORT" ] && break; sleep 1; done
 cd "$out"
-LD_PRELOAD="$root/stubs/bin/ptymodem.so" timeout 900 mono xunit.console.exe WL21HW.Tests.dll -parallel none -noshadow -noappdomain >"$out/xunit.log" 2>&1 &
+LD_PRELOAD="$root/stubs/bin/ptymodem.so" mono xunit.console.exe WL21HW.Tests.dll -parallel none -noshadow -noappdomain >"$out/xunit.log" 2>&1 &
 mpid=$!
-# Mono can hang on exit while it stops the tests' UI thread: stop it once the summary is out.
-while kill -0 "$mpid" 2>/dev/null; do
-  if grep -q "Total: [0-9]" "$out/xunit.log"; then sleep 2; kill "$mpid" 2>/dev/null; sleep 1; pkill -9 -f "xunit.console.exe WL21HW.Tests.dll"; break; fi
+# Mono can hang on exit while it stops the tests' UI thread: stop it by its id once the summary
+# is out, or after 15 minutes.
+for _ in $(seq 1 900); do
+  kill -0 "$mpid" 2>/dev/null || break
+  if grep -q "Total: [0-9]" "$out/xunit.log"; then sleep 2; break; fi
   sleep 1
 done
+kill -9 "$mpid" 2>/dev/null
 cat "$out/xunit.log"
 kill "${pids[@]}" 2>/dev/null
 summary=$(grep -E "Total: [0-9]+" "$out/xunit.log" | tail -1)
