@@ -258,7 +258,7 @@ Friend Class frmSendData21w
 		ReDim bytData(Len(strHex) \ 2 - 1)
 		For i = 0 To UBound(bytData)
 			If Not (Mid(strHex, i * 2 + 1, 2) Like "[0-9A-F][0-9A-F]") Then Exit Function
-			If Not toHex2(AscW(Mid(strHex, i * 2 + 1, 1)), AscW(Mid(strHex, i * 2 + 2, 1)), bytData(i)) Then Exit Function
+			toHex2(AscW(Mid(strHex, i * 2 + 1, 1)), AscW(Mid(strHex, i * 2 + 2, 1)), bytData(i))
 		Next
 		FromHexText = True
 	End Function
