@@ -29,7 +29,7 @@ for _ in $(seq 1 900); do
   if grep -q "Total: [0-9]" "$out/xunit.log"; then sleep 2; break; fi
   sleep 1
 done
-kill -9 "$mpid" 2>/dev/null
+kill -9 "$mpid" 2>/dev/null; wait "$mpid" 2>/dev/null
 cat "$out/xunit.log"
 kill "${pids[@]}" 2>/dev/null
 summary=$(grep -E "Total: [0-9]+" "$out/xunit.log" | tail -1)
