@@ -15,8 +15,9 @@ Friend Class frmSelCommPort
 	End Sub
 
 	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOk.Click
-        ' Index 0 is the prompt entry, so nothing is saved unless a real port is chosen.
-        If cmbPortName.SelectedIndex <> 0 Then
+        ' Index 0 is the prompt entry and -1 is no entry chosen (a typed name that is not in the
+        ' list), so nothing is saved unless a real port is chosen.
+        If cmbPortName.SelectedIndex > 0 Then
             useComName = cmbPortName.SelectedItem
             ' Drops the "COM" prefix, so "COM12" gives 12. A name that is not COMn, such as
             ' /dev/ttyUSB0, has no number (-1); the transfer opens useComName itself.

@@ -84,6 +84,23 @@ Public Class TransferTests
                    Ui.MainForm.mnuSelPort.PerformClick()
                    Assert.Equal("unchanged", useComName)
                    Assert.Equal("", File.ReadAllText(comTxt))
+                   ' No entry chosen (-1, as after a typed name that is not listed) counts as the prompt.
+                   Dim thrown As Exception = Nothing
+                   Ui.DialogAnswer = Sub(d)
+                                         Dim p = DirectCast(d, frmSelCommPort)
+                                         p.cmbPortName.SelectedIndex = -1
+                                         Try
+                                             p.cmdOk.PerformClick()
+                                         Catch ex As Exception
+                                             thrown = ex
+                                             p.Close()
+                                         End Try
+                                     End Sub
+                   Ui.MainForm.mnuSelPort.PerformClick()
+                   Assert.Null(thrown)
+                   ' The dialog's Load took useComName from the empty COM.txt.
+                   Assert.Equal("", useComName)
+                   Assert.Equal("", File.ReadAllText(comTxt))
 
                    Dim listed As New List(Of Object)
                    Ui.DialogAnswer = Sub(d)
