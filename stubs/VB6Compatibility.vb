@@ -192,11 +192,9 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             For k As Integer = 0 To tokens.Count - 1
                 Dim t As String = tokens(k)
                 Select Case t(0)
-                    Case "y"c : sb.Append(t)
-                    Case "d"c : sb.Append(t)
+                    Case "y"c, "d"c, "s"c : sb.Append(t)
                     Case "h"c : sb.Append(t.ToUpperInvariant())
                     Case "n"c : sb.Append(New String("m"c, t.Length))
-                    Case "s"c : sb.Append(t)
                     Case "m"c
                         If t.Length <= 2 AndAlso (NearestDatePart(tokens, k, -1) = "h"c OrElse NearestDatePart(tokens, k, 1) = "s"c) Then
                             sb.Append(t)
