@@ -73,8 +73,12 @@ Partial Friend Class CStringList
 		Set(ByVal Value As Boolean)
 			If Value = FCaseSensitive Then Exit Property
 			FCaseSensitive = Value
+			' A sorted list is sorted again in the new order. FSorted is cleared around Sort
+			' because CustomSort only sorts while Sorted is False.
 			If Sorted Then
+				FSorted = False
 				Sort()
+				FSorted = True
 			End If
 		End Set
 	End Property

@@ -270,7 +270,8 @@ Friend Class Cls_Ini
         If INI_SectCnt > 0 Then 'あるセクション内を検索
             For i = 0 To INI_SectCnt - 1
                 If GetSectName(INI_Sect(i).Name) = SectionName Then
-                    If INI_Sect(i).KeysCnt > 0 Then
+                    ' A section without keys is matched too; its For is skipped with j = 0.
+                    If INI_Sect(i).KeysCnt >= 0 Then
                         For j = 0 To INI_Sect(i).KeysCnt - 1 'KeyNameを検索
                             If GetKeyName(INI_Sect(i).Keys(j)) = KeyName Then
                                 INI_Sect(i).Keys(j) = ChangeKey(KeyName, Value) 'KeyNameがある場合は上書き
@@ -349,6 +350,9 @@ Friend Class Cls_Ini
                 If GetSectName(INI_Sect(i).Name) = Section Then
                     ' The first section of that name without keys ends the search.
                     If INI_Sect(i).KeysCnt <= 0 Then Exit For
+                    ' Each section of that name starts its kept keys afresh.
+                    KeysCnt = 0
+                    Erase Keys
                     For j = 0 To INI_Sect(i).KeysCnt - 1
                         If GetKeyName(INI_Sect(i).Keys(j)) <> Key Then
                             ReDim Preserve Keys(j)
@@ -383,6 +387,9 @@ Friend Class Cls_Ini
             FileClose(file)
             Exit Function
         End If
+        ' A new read replaces the lines and sections of an earlier one.
+        Erase INI_File
+        Erase INI_Sect
         Do Until EOF(file)
             ReDim Preserve INI_File(A)
             INI_File(A) = LineInput(file)
@@ -416,8 +423,8 @@ Friend Class Cls_Ini
     End Function
 
     ''' <summary>
-    ''' Overwrites the whole file. Returns False only when it cannot be opened; a write error just
-    ''' ends the loop.
+    ''' Overwrites the whole file. Returns False when it cannot be opened or a write error ends the
+    ''' loop.
     ''' </summary>
     Public Function Save() As Boolean
         Dim i As Integer
@@ -438,7 +445,7 @@ Friend Class Cls_Ini
         Next
 
         FileClose(file)
-        Save = True
+        Save = (Err.Number = 0)
     End Function
 
     ''' <summary>

@@ -32,6 +32,7 @@ Friend Class frmDontShow
 
 Err_Proc:
         ' Open or write errors are reported through ErrMsg and not raised, so callers continue.
+        FileClose(hFile)
         ErrMsg(Err.Number, Err.Description, MODULE_NAME & "AddLogMessage()", Erl())
 
     End Sub
@@ -115,7 +116,7 @@ Err_Proc:
 
     Public Sub G_showLogMsg()
 
-        Dim i As Short
+        Dim i As Integer
 
         txtLog.Text = ""
         ' G_strLogMsg is read from index 1 to G_intLogMsgCnt.
@@ -162,7 +163,9 @@ Err_Proc:
                 .Right_Renamed = (.Left_Renamed + Picture1.ClientRectangle.Width / 16)
                 .Bottom = Picture1.ClientRectangle.Height
                 Ret = FillRect(h, R, hBrush)
-                Me.Picture1.CreateGraphics.DrawLine(System.Drawing.Pens.Yellow, R.Left_Renamed, 0, R.Left_Renamed, R.Bottom)
+                Using lines As System.Drawing.Graphics = Me.Picture1.CreateGraphics
+                    lines.DrawLine(System.Drawing.Pens.Yellow, R.Left_Renamed, 0, R.Left_Renamed, R.Bottom)
+                End Using
             End With
         Next
         g.ReleaseHdc(h)

@@ -5,6 +5,8 @@ Friend Class frmEditAnswer
 	
     Public Result As Boolean
     Public UserCmdString As String
+    ' Entry 0 as Init found it; put back when the dialog closes without OK.
+    Private OrgCmdString As String
 
     Public Sub Init(ByRef ListIndex As Short)
         Dim i As Short
@@ -17,6 +19,7 @@ Friend Class frmEditAnswer
         For i = 0 To G_slstAnswerList.Count - 1
             cmbCenter.Items.Add(G_slstAnswerList(i))
         Next
+        OrgCmdString = G_slstAnswerList.GetObject_Renamed(0)
         ' ListIndex must be a valid index into G_slstAnswerList. Because Items was just cleared,
         ' this raises SelectedIndexChanged, which fills txtCmd.
         cmbCenter.SelectedIndex = ListIndex
@@ -69,6 +72,11 @@ Friend Class frmEditAnswer
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
     End Sub
+
+	Private Sub frmEditAnswer_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+		' txtCmd_ModifiedChanged stores each keystroke at once, so Cancel undoes it here.
+		If Not Result Then G_slstAnswerList.PutObject(0, OrgCmdString)
+	End Sub
 
 	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         ' Reads the stored entry, not txtCmd, so this relies on txtCmd_ModifiedChanged having

@@ -9,6 +9,9 @@ Friend Class frmEditCenter
     Inherits System.Windows.Forms.Form
     Public Result As Boolean
     Public UserCmdString As String
+    ' The entry Init opened and its command; put back when the dialog closes without OK.
+    Private OrgIndex As Short
+    Private OrgCmdString As String
 
     ''' <summary>
     ''' ListIndex is a zero-based combo index; setting SelectedIndex raises SelectedIndexChanged,
@@ -26,6 +29,8 @@ Friend Class frmEditCenter
         For i = 1 To 1
             cmbCenter.Items.Add((G_slstCenterList(i)))
         Next
+        OrgIndex = ListIndex + 1
+        OrgCmdString = CStr(G_slstCenterList.GetObject_Renamed(OrgIndex))
         cmbCenter.SelectedIndex = ListIndex
 
     End Sub
@@ -71,10 +76,13 @@ Friend Class frmEditCenter
     End Sub
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         ' Edits are already stored in G_slstCenterList by txtCmd_ModifiedChanged, so the list
-        ' entry is returned rather than txtCmd; Cancel leaves those stored edits in place too.
+        ' entry is returned rather than txtCmd; closing without OK puts the entry back.
         UserCmdString = CStr(G_slstCenterList.GetObject_Renamed(cmbCenter.SelectedIndex + 1))
         Result = True
         Me.Close()
+    End Sub
+    Private Sub frmEditCenter_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If Not Result Then G_slstCenterList.PutObject(OrgIndex, OrgCmdString)
     End Sub
     Private Sub UpdateControls()
         'changing combo box selection or listbox list
@@ -125,6 +133,9 @@ Friend Class frmEditCenter
                 strOuter = frmOuter.ClickedNumber & ",," & strOuter
             End If
             txtCmd.Text = strOuter
+            ' Text set from code leaves Modified False; setting it stores the change through
+            ' txtCmd_ModifiedChanged as a keystroke does.
+            txtCmd.Modified = True
         End If
     End Sub
 

@@ -41,7 +41,7 @@ Partial Friend Class frmWL21HW
         oIniFile.Section = "会社情報"
         ' [会社情報] is read from the same file already loaded in oIniFile; only Section changes.
         M_slstProvCenter = New CStringList
-        M_slstProvider.Duplicates = CStringList.TDuplicates.dupError
+        M_slstProvCenter.Duplicates = CStringList.TDuplicates.dupError
         iTelCount = oIniFile.KeyCount(-1, oIniFile.Section)
         For i = 0 To iTelCount - 1
             sWk = oIniFile.GetKey(oIniFile.Section, i)

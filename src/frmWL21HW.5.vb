@@ -315,16 +315,16 @@ Partial Friend Class frmWL21HW
 				strERRinput = strERRinput & "通報先" & a & "：電話番号は" 
 				strERRinput = strERRinput & 24 & "桁まで設定できます。" & vbCrLf
 				If flgError = False Then
-					SelectTab1()
-					txtTelNum(a).Focus()
+					SelectTab3()
+					txtTelNumSMS(a - 1).Focus()
 				End If
 				flgError = True
 			Else
 				If G_slstIgnoreList.IndexOf(VB.Right(bufTelNum, 8)) <> - 1 Then
 					strERRinput = strERRinput & "通報先" & a & "：この電話番号は登録できません。" & vbCrLf
 					If flgError = False Then
-						SelectTab1()
-						txtTelNum(a).Focus()
+						SelectTab3()
+						txtTelNumSMS(a - 1).Focus()
 					End If
 					flgError = True
 				End If
@@ -332,7 +332,7 @@ Partial Friend Class frmWL21HW
 			
 		Next 
 		
-		If flgSyozaitiError = True Then
+		If flgSyozaitiError = False Then
 			
 			'所在地
 			If Not CanConvMessageCode(mdlWL100FileIO.udtWL21HWNowCfg.strSyozaiti, False, False, True) Then
@@ -446,7 +446,7 @@ Partial Friend Class frmWL21HW
 		Dim msg As String
 
 		' Returns 1 when the user chose to save, 0 when nothing changed or the user declined, and
-		' -1 on Cancel.
+		' -1 on Cancel or an error.
 		If UpdateWlCfg() Then
 			msg = "設定内容の変更があります。" & vbCrLf
 			msg = msg & "現在の設定を保存しますか？"
@@ -473,8 +473,8 @@ errTrap:
 			Call ErrMsg(Err.Number, Err.Description, MODULE_NAME, Erl())
 			Call My.Forms.frmDontShow.G_showLogMsg()
 		End If
-		Resume exitFunction
 		updateConfigFile = -1
+		Resume exitFunction
 		
 	End Function
 

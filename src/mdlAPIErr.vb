@@ -674,16 +674,16 @@ Module mdlAPIErr
 
 	''' <summary>
 	''' This routine takes no arguments and returns nothing; its results go into G_lngLastErr and
-	''' G_strLastErrMsg. The last-error value belongs to each thread. So this must run on the same
-	''' thread that made the failing Windows call, and before any other Windows call on that thread,
-	''' because a later call can replace the value. An unlisted code raises no error; it just leaves
-	''' an empty message.
+	''' G_strLastErrMsg. The code is Err.LastDllError, which the runtime keeps from the last Declare
+	''' call on the thread, so the runtime's own calls in between cannot change it. This must run on
+	''' the same thread that made the failing call, before any other Declare call on it. An unlisted
+	''' code raises no error; it just leaves an empty message.
 	''' </summary>
 	Public Sub G_GetWinErrMsg()
 
 		' The code is read once and kept in the field. The Select Case and every later reader then
 		' use the same value, even if the thread's last error changes afterwards.
-		G_lngLastErr = GetLastError
+		G_lngLastErr = Err.LastDllError
 
 
 		' Select Case tests each Case in order and runs only the first that matches. Where
@@ -1186,9 +1186,9 @@ Module mdlAPIErr
 			' others falls through to Case Else.
 			Case ERROR_SEVERITY_ERROR : G_strLastErrMsg = ""
 			Case ERROR_SEVERITY_INFORMATIONAL : G_strLastErrMsg = ""
-			' A last-error of 0 first matches here, so it leaves G_strLastErrMsg empty. Any Case
+			' A last-error of 0 first matches here, so the success text is given here. Any Case
 			' further down with value 0 does not run for that code.
-			Case ERROR_SEVERITY_SUCCESS : G_strLastErrMsg = ""
+			Case ERROR_SEVERITY_SUCCESS : G_strLastErrMsg = "操作は成功した。"
 			Case ERROR_SEVERITY_WARNING : G_strLastErrMsg = ""
 			Case ERROR_SHARING_BUFFER_EXCEEDED : G_strLastErrMsg = ""
 			Case ERROR_SHARING_PAUSED : G_strLastErrMsg = ""

@@ -59,7 +59,8 @@ Module mdlDelphi
             If (udtFindData.dwFileAttributes And FILE_ATTRIBUTE_DIRECTORY) = 0 Then
                 Call FileTimeToLocalFileTime(udtFindData.ftLastWriteTime, udtLocalTime)
                 If FileTimeToDosDateTime(udtLocalTime, intFileDate, intFileTime) Then
-                    FileAge = intFileDate And &HFFFFF000 Or intFileTime
+                    ' The DOS date goes in the high word and the DOS time in the low word.
+                    FileAge = intFileDate << 16 Or intFileTime
                     Exit Function
                 End If
             End If

@@ -11,7 +11,7 @@ Module mdlLog
 
     ' システムログ用
 	Public G_strLogMsg() As String
-    Public G_intLogMsgCnt As Short
+    Public G_intLogMsgCnt As Integer
 
     ''' <summary>
     ''' Trims SYSTEM.LOG to its newest LOG_LIST_NUM lines, rewrites the file and appends those lines
@@ -78,6 +78,8 @@ ClearSysLogFile_Exit:
         Exit Sub
 
 ClearSysLogFile_Err:
+        ' The file opened before the error is closed, so its handle is not left open.
+        Call FileClose(intFileNumber)
         Call MsgBox(CStr(Err.Number) & ":" & Err.Description & " (WriteSysLogMsg)", MsgBoxStyle.OkOnly, "ｴﾗｰ")
         Resume ClearSysLogFile_Exit
 
@@ -166,6 +168,8 @@ WriteSysLogMsg_Exit:
         Exit Sub
 
 WriteSysLogMsg_Err:
+        ' The file opened before the error is closed, so its handle is not left open.
+        Call FileClose(intFn)
         Call MsgBox(CStr(Err.Number) & ":" & Err.Description & " (WriteSysLogMsg)", MsgBoxStyle.OkOnly, "ｴﾗｰ")
         Resume WriteSysLogMsg_Exit
 

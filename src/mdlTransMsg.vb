@@ -50,7 +50,7 @@ Module mdlTransMsg
 				strWork = Mid(strWork, 2, Len(strWork) - 1)
 			End If
 			'文字列の最後を表す末尾の ダブルクォートマークを取り除く
-			If Mid(strWork, Len(strWork), 1) = Chr(34) Then
+			If Right(strWork, 1) = Chr(34) Then
 				strWork = Mid(strWork, 1, Len(strWork) - 1)
 			End If
 
@@ -95,7 +95,7 @@ Module mdlTransMsg
 				strWork = Mid(strWork, 2, Len(strWork) - 1)
 			End If
 			'文字列の最後を表す末尾の ダブルクォートマークを取り除く
-			If Mid(strWork, Len(strWork), 1) = Chr(34) Then
+			If Right(strWork, 1) = Chr(34) Then
 				strWork = Mid(strWork, 1, Len(strWork) - 1)
 			End If
 
@@ -424,7 +424,7 @@ ErrQcast:
 	'========================================================================================
 	Public Function IsZenkaku(ByVal S As String) As Boolean
 		Dim ch As Integer
-		ch = (Asc(S) / 256) And 255
+		ch = (Asc(S) \ 256) And 255
 		IsZenkaku = (IsDBCSLeadByte((ch))) <> 0
 	End Function
 
@@ -433,7 +433,8 @@ ErrQcast:
 	' Content 	：２つのバイト値を1つのShort値にマージする
 	'========================================================================================
 	Public Function MAKEWORD(ByRef a As Byte, ByRef B As Byte) As Short
-		MAKEWORD = a Or CLng(B * 256.0)
+		' B is the high byte; from 128 up the Short comes out negative, as a 16-bit word read signed.
+		MAKEWORD = BitConverter.ToInt16(New Byte() {a, B}, 0)
 	End Function
 
 	'========================================================================================

@@ -921,6 +921,9 @@ L1:
 					f.hNameMappings = 0
 					f.lpszProgressTitle = System.Runtime.InteropServices.Marshal.StringToCoTaskMemAnsi("設定ファイルのバックアップ")
 					intReturn = SHFileOperation(f)
+					System.Runtime.InteropServices.Marshal.FreeCoTaskMem(f.pFrom)
+					System.Runtime.InteropServices.Marshal.FreeCoTaskMem(f.pTo)
+					System.Runtime.InteropServices.Marshal.FreeCoTaskMem(f.lpszProgressTitle)
 					
 					' The old file is deleted after the copy so that the INI is written from
 					' scratch.
@@ -946,6 +949,9 @@ L1:
 						f.hNameMappings = 0
 						f.lpszProgressTitle = System.Runtime.InteropServices.Marshal.StringToCoTaskMemAnsi("設定ファイルの書き込み")
 						intReturn = SHFileOperation(f)
+						System.Runtime.InteropServices.Marshal.FreeCoTaskMem(f.pFrom)
+						System.Runtime.InteropServices.Marshal.FreeCoTaskMem(f.pTo)
+						System.Runtime.InteropServices.Marshal.FreeCoTaskMem(f.lpszProgressTitle)
 						Kill(strFileName)
 					End If
 				End If
@@ -1180,6 +1186,8 @@ L1:
 		'手順文字列（制御）の開始番地を文字列の文字数だけ進める
 		For intCounter = LBound(udtWL21HWNowCfg.strSettenInputMsg) To UBound(udtWL21HWNowCfg.strSettenInputMsg)
 			If udtWL21HWNowCfg.strSettenInputMsg(intCounter) <> "" Then
+				' The text as kuten codes, the form SetEEPROMData turns back with ConvKuten2SJIS.
+				stemp = ConvMessageCode(udtWL21HWNowCfg.strSettenInputMsg(intCounter), False, False, True)
 				'手順文字列の開始位置をEEPROMに書き込む
 				bytEEPROMData(36 + ((intCounter - 1) * 2)) = CByte(wordIndex And &HFFs)
 				' The high byte comes out exact because the masked value is a multiple of 256. For
@@ -1211,7 +1219,7 @@ L1:
 		Next 
 		' 手順文字列（認証）
 		intCounter = 0
-		For wordCounter = LBound(udtWL21HWNowCfg.strAuthNumb) To UBound(udtWL21HWNowCfg.strAuthNumb)
+		For wordCounter = 1 To UBound(udtWL21HWNowCfg.strAuthNumb)
 			If udtWL21HWNowCfg.strAuthNumb(wordCounter) = "" Then Exit For
 			intCounter = intCounter + 1
 		Next 
@@ -1224,7 +1232,7 @@ L1:
 		' &HB0, the entries sit at &HB0 and &HB2 and the terminator at &HB4. The 13-byte numbers
 		' then sit at &HB6 and &HC3.
 		wordIndex = wordIndex + ((intCounter + 1) * 2)
-		For wordCounter = LBound(udtWL21HWNowCfg.strAuthNumb) To UBound(udtWL21HWNowCfg.strAuthNumb)
+		For wordCounter = 1 To UBound(udtWL21HWNowCfg.strAuthNumb)
 			If udtWL21HWNowCfg.strAuthNumb(wordCounter) = "" Then Exit For
 			bytEEPROMData(lngOffset) = CByte(wordIndex And &HFFs)
 			bytEEPROMData(lngOffset + 1) = CByte(CShort(wordIndex And &HFF00) / 256)
@@ -1317,7 +1325,8 @@ L1:
 		'１０秒単位の設定
 		'WL21HWのコンボボックスは１０秒単位で更新すればよい。従って、Fix関数
 		'で整数処理をすることが正しいアルゴリズムを組み立てることにつながる。
-		For wordCounter = 1 To UBound(udtWL21HWNowCfg.lngChatTime)
+		' The layout holds four times (EEADR_CHATTIME1 to EEADR_CHATTIME4) before the power-cut time.
+		For wordCounter = 1 To (EEADR_CHATTIME4 - EEADR_CHATTIME1) / 2 + 1
 			' Times are stored in 20 ms units as 16-bit little-endian values, so the default 200
 			' ms becomes 10 (bytes 0A 00). Fix drops any remainder, which means 210 ms is read
 			' back as 200.
@@ -1340,8 +1349,8 @@ L0:
 	
 	''' <summary>
 	''' Reverses MakeEEPROMData into udtWL21HWNowCfg and returns 0, or -1 after logging an error.
-	''' SMS numbers, destination flags, location and header texts, and the periodic report day and
-	''' time are not held in the image and stay as they were.
+	''' SMS numbers, destination flags, location and header texts, chat times 5 to 8, and the
+	''' periodic report day and time are not held in the image and stay as they were.
 	''' </summary>
 	Public Function SetEEPROMData(ByRef EEPROMData() As Byte) As Short
 		Dim dialno_top As Short
@@ -1452,7 +1461,7 @@ L0:
 		
 		
 		' ChatTimeを読み出す
-		For intCounter = 1 To UBound(udtWL21HWNowCfg.lngChatTime)
+		For intCounter = 1 To (EEADR_CHATTIME4 - EEADR_CHATTIME1) / 2 + 1
 			offset = EEPROMData(WL21HW_PARAM_BASE + EEADR_CHATTIME1 + ((intCounter - 1) * 2) + 1)
 			udtWL21HWNowCfg.lngChatTime(intCounter) = ((EEPROMData(WL21HW_PARAM_BASE + EEADR_CHATTIME1 + ((intCounter - 1) * 2)) + (offset * 256)) * 20)
 		Next 

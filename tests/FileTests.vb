@@ -135,7 +135,10 @@ Public Class FileTests
                        names.Add(History(i))
                    Next
                    Assert.Equal({"file5.INI", "file12.INI", "file11.INI", "file10.INI", "file9.INI", "file8.INI", "file7.INI", "file6.INI", "file4.INI", "file3.INI"}, names.ToArray())
+                   ' A history section with no entries yet takes them, with no second section.
+                   File.WriteAllText(GetIniFileName(), "[履歴]" & vbLf)
                    CallForm("WriteFileHistory")
+                   Assert.Single(File.ReadAllLines(GetIniFileName()), "[履歴]")
                    CallForm("AddFileHistory", "other.INI")
                    CallForm("ReadFileHistory")
                    Assert.Equal(10, History.Count)

@@ -10,6 +10,13 @@ Public Class ListAndIniTests
         Assert.Equal(2, list.IndexOf("c"))
         Assert.Equal(0, list.IndexOf("A"))
         Assert.Equal(-1, list.IndexOf("bb"))
+        ' Made case-sensitive after sorting, the list is sorted again so that Find still finds.
+        Dim codes As New CStringList
+        codes.Add("a") : codes.Add("b") : codes.Add("C")
+        codes.Sorted = True
+        codes.CaseSensitive = True
+        Assert.Equal(0, codes.IndexOf("C"))
+        Assert.Equal(-1, codes.IndexOf("c"))
     End Sub
 
     <Fact>
@@ -28,7 +35,7 @@ Public Class ListAndIniTests
     End Sub
 
     <Fact>
-    Public Sub CountsTheKeysOfASectionReadFromAFile()
+    Public Sub CountsTheKeysOfASectionReadFromAFileAndKeepsToItOnASecondReadAndADelete()
         Dim path = IO.Path.GetTempFileName()
         File.WriteAllText(path, "[A]" & vbLf & "x=1" & vbLf & "y=2" & vbLf & ";note" & vbLf & "[B]" & vbLf & "z=3" & vbLf)
         Dim ini As New Cls_Ini With {.Path = path}
@@ -36,6 +43,12 @@ Public Class ListAndIniTests
         Assert.Equal(2, ini.KeyCount(-1, "A"))
         Assert.Equal(1, ini.KeyCount(-1, "B"))
         Assert.Equal(0, ini.KeyCount(-1, "C"))
+        ' A second read replaces the first; a delete reaches both sections of one name.
+        File.WriteAllText(path, "[B]" & vbLf & "z=3" & vbLf & "w=5" & vbLf & "[B]" & vbLf & "y=2" & vbLf & "z=4" & vbLf)
+        ini.Read()
+        Assert.Equal({2, 0, 2}, {ini.SectCount, ini.KeyCount(-1, "A"), ini.KeyCount(-1, "B")})
+        ini.Delete("B", "z")
+        Assert.Equal({"5", "2", "none"}, {ini.GetValue("B", "w"), ini.GetValue("B", "y"), ini.GetValue("B", "z", "none")})
         File.Delete(path)
     End Sub
 End Class

@@ -163,6 +163,22 @@ Public Class TransferTests
     End Sub
 
     <Fact>
+    Public Sub EepromImageKeepsTheAuthenticationNumbersAndFourTimes()
+        ResetWL21HWCfg(udtWL21HWNowCfg)
+        udtWL21HWNowCfg.strAuthNumb(1) = "0312345678" : udtWL21HWNowCfg.strAuthNumb(2) = "0456"
+        For i = 1 To 8 : udtWL21HWNowCfg.lngChatTime(i) = i * 1000 : Next
+        udtWL21HWNowCfg.lngPowerCutTime = 9000
+        Dim image(WL21HW_24LCXX_MAXSIZE) As Byte
+        MakeEEPROMData(image)
+        ResetWL21HWCfg(udtWL21HWNowCfg)
+        Assert.Equal(0S, SetEEPROMData(image))
+        Assert.Equal({"0312345678", "0456", ""}, udtWL21HWNowCfg.strAuthNumb.Skip(1).Take(3))
+        ' The image holds times 1 to 4 before the power-cut time; 5 to 8 stay as they were.
+        Assert.Equal({1000, 2000, 3000, 4000, 200, 200, 200, 200}, udtWL21HWNowCfg.lngChatTime.Skip(1))
+        Assert.Equal(9000, udtWL21HWNowCfg.lngPowerCutTime)
+    End Sub
+
+    <Fact>
     Public Sub HexPairsAndPackedPhoneNumbersConvertBothWays()
         Dim u, l, b As Byte
         toAscii2(&H3C, u, l)
