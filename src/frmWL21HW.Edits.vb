@@ -306,7 +306,7 @@ Partial Friend Class frmWL21HW
 	End Sub
 	
 	'**********************************************************************************
-	'　関数名     : shkSMSKobetu_CheckStateChanged
+	'　関数名     : chkSMSKobetu_CheckStateChanged
 	'　機能       : 
 	'　返り値     : なし
 	'　引数       : eventSender ・・・呼び出し元
@@ -314,9 +314,9 @@ Partial Friend Class frmWL21HW
 	'　機能説明   : 通報先の設定SMS・個別にチェックが入った/はづされた時
 	'　備考       :
 	'**********************************************************************************
-	Private Sub shkSMSKobetu_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles shkSMSKobetu.CheckStateChanged
+	Private Sub chkSMSKobetu_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSMSKobetu.CheckStateChanged
 		' Only Checked counts as true. Indeterminate is stored as false.
-		udtWL21HWNowCfg.blnOneOffCall = (System.Windows.Forms.CheckState.Checked = shkSMSKobetu.CheckState)
+		udtWL21HWNowCfg.blnOneOffCall = (System.Windows.Forms.CheckState.Checked = chkSMSKobetu.CheckState)
 		Call UpdateControls()
 	End Sub
 	
@@ -454,37 +454,37 @@ Partial Friend Class frmWL21HW
 		Dim ctrlX As Integer
 		Dim ctrlY As Integer
 		
-		' Disabled controls raise no mouse events, so the hint for a disabled shkSMSKobetu is
+		' Disabled controls raise no mouse events, so the hint for a disabled chkSMSKobetu is
 		' driven from the group box's MouseMove by hit-testing by hand. The control's origin in
 		' form client coordinates is built by adding three Locations. That sum holds only while
-		' shkSMSKobetu sits directly in GroupBox4, GroupBox4 directly in pnlZentai, and pnlZentai
+		' chkSMSKobetu sits directly in GroupBox4, GroupBox4 directly in pnlZentai, and pnlZentai
 		' directly on the form.
-		ctrlX = GroupBox4.Location.X + pnlZentai.Location.X + shkSMSKobetu.Location.X
-		ctrlY = GroupBox4.Location.Y + pnlZentai.Location.Y + shkSMSKobetu.Location.Y
+		ctrlX = GroupBox4.Location.X + pnlZentai.Location.X + chkSMSKobetu.Location.X
+		ctrlY = GroupBox4.Location.Y + pnlZentai.Location.Y + chkSMSKobetu.Location.Y
 		
 		' The cursor is converted to form client coordinates to match ctrlX and ctrlY. e.Location
 		' would be relative to the group box instead.
 		x = Me.PointToClient(System.Windows.Forms.Cursor.Position).X
 		y = Me.PointToClient(System.Windows.Forms.Cursor.Position).Y
 		
-		If shkSMSKobetu.Enabled = False Then
+		If chkSMSKobetu.Enabled = False Then
 			' The bounds are strict, so a cursor exactly on an edge pixel counts as outside.
-			If x > ctrlX And x < ctrlX + shkSMSKobetu.Size.Width And y > ctrlY And y < ctrlY + shkSMSKobetu.Size.Height Then
+			If x > ctrlX And x < ctrlX + chkSMSKobetu.Size.Width And y > ctrlY And y < ctrlY + chkSMSKobetu.Size.Height Then
 				' The flag stops Show from being called again on every mouse move while the cursor
 				' stays over the control. It is reset only when the cursor leaves the control's
 				' rectangle.
-				If shkSMSKobetuIn = False Then
+				If chkSMSKobetuIn = False Then
 					' Active was cleared on the last hide, so it is set back before Show.
 					ToolTip2.Active = True
 					' The hint is drawn 50 pixels below the control's top in form client
 					' coordinates and lasts intTtpTime milliseconds.
 					ToolTip2.Show("SMS通報先の設定が無いときはチェックできません。", Me, ctrlX, ctrlY + 50, intTtpTime)
-					shkSMSKobetuIn = True
+					chkSMSKobetuIn = True
 				End If
 			Else
 				ToolTip2.RemoveAll()
 				ToolTip2.Active = False
-				shkSMSKobetuIn = False
+				chkSMSKobetuIn = False
 			End If
 		End If
 	End Sub

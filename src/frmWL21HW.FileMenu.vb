@@ -184,7 +184,7 @@ Partial Friend Class frmWL21HW
 		If TabStrip1.SelectedItem.Index = 1 Then
 			' These controls start disabled and are enabled only if a matching recipient is found.
 			' Exit For stops at the first one.
-			shkSMSKobetu.Enabled = False
+			chkSMSKobetu.Enabled = False
 			
 			cmbTeikiDay.Enabled = False
             cmbTeikiTime.Enabled = False
@@ -194,43 +194,43 @@ Partial Friend Class frmWL21HW
                 ' number do not enable anything.
                 If udtWL21HWNowCfg.strTelNumbSMS(i) <> "" Then
                     If udtWL21HWNowCfg.blnINSMS1(i) = True Then
-                        shkSMSKobetu.Enabled = True
+                        chkSMSKobetu.Enabled = True
                         Exit For
                     End If
                     If udtWL21HWNowCfg.blnINSMS2(i) = True Then
-                        shkSMSKobetu.Enabled = True
+                        chkSMSKobetu.Enabled = True
                         Exit For
                     End If
                     If udtWL21HWNowCfg.blnINSMS3(i) = True Then
-                        shkSMSKobetu.Enabled = True
+                        chkSMSKobetu.Enabled = True
                         Exit For
                     End If
                     If udtWL21HWNowCfg.blnINSMS4(i) = True Then
-                        shkSMSKobetu.Enabled = True
+                        chkSMSKobetu.Enabled = True
                         Exit For
                     End If
                     If udtWL21HWNowCfg.blnINSMS5(i) = True Then
-                        shkSMSKobetu.Enabled = True
+                        chkSMSKobetu.Enabled = True
                         Exit For
                     End If
                     If udtWL21HWNowCfg.blnINSMS6(i) = True Then
-                        shkSMSKobetu.Enabled = True
+                        chkSMSKobetu.Enabled = True
                         Exit For
                     End If
                     If udtWL21HWNowCfg.blnINSMS7(i) = True Then
-                        shkSMSKobetu.Enabled = True
+                        chkSMSKobetu.Enabled = True
                         Exit For
                     End If
                     If udtWL21HWNowCfg.blnINSMS8(i) = True Then
-                        shkSMSKobetu.Enabled = True
+                        chkSMSKobetu.Enabled = True
                         Exit For
                     End If
                     If udtWL21HWNowCfg.blnTeikiSMS(i) = True Then
-                        shkSMSKobetu.Enabled = True
+                        chkSMSKobetu.Enabled = True
                         Exit For
                     End If
                     If udtWL21HWNowCfg.blnTeihukuSMS(i) = True Then
-                        shkSMSKobetu.Enabled = True
+                        chkSMSKobetu.Enabled = True
                         Exit For
                     End If
                 End If

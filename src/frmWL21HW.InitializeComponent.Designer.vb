@@ -28,7 +28,7 @@ Partial Class frmWL21HW
         Me.txtTelNumSMS1 = New System.Windows.Forms.TextBox()
         Me.cmbTeikiDay = New System.Windows.Forms.ComboBox()
         Me.cmbTeikiTime = New System.Windows.Forms.ComboBox()
-        Me.shkSMSKobetu = New System.Windows.Forms.CheckBox()
+        Me.chkSMSKobetu = New System.Windows.Forms.CheckBox()
         Me._Picture1_0 = New System.Windows.Forms.Panel()
         Me._Frame2_2 = New System.Windows.Forms.GroupBox()
         Me.chkTeihuku_2 = New System.Windows.Forms.CheckBox()
@@ -667,15 +667,15 @@ Partial Class frmWL21HW
         Me.cmbTeikiTime.TabIndex = 5
         Me.ToolTip1.SetToolTip(Me.cmbTeikiTime, "0時～23時から選択します。")
         '
-        'shkSMSKobetu
+        'chkSMSKobetu
         '
-        Me.shkSMSKobetu.AutoSize = True
-        Me.shkSMSKobetu.Location = New System.Drawing.Point(12, 20)
-        Me.shkSMSKobetu.Name = "shkSMSKobetu"
-        Me.shkSMSKobetu.Size = New System.Drawing.Size(48, 16)
-        Me.shkSMSKobetu.TabIndex = 0
-        Me.shkSMSKobetu.Text = "する"
-        Me.shkSMSKobetu.UseVisualStyleBackColor = True
+        Me.chkSMSKobetu.AutoSize = True
+        Me.chkSMSKobetu.Location = New System.Drawing.Point(12, 20)
+        Me.chkSMSKobetu.Name = "chkSMSKobetu"
+        Me.chkSMSKobetu.Size = New System.Drawing.Size(48, 16)
+        Me.chkSMSKobetu.TabIndex = 0
+        Me.chkSMSKobetu.Text = "する"
+        Me.chkSMSKobetu.UseVisualStyleBackColor = True
         '
         '_Picture1_0
         '

@@ -94,7 +94,7 @@ Partial Friend Class frmWL21HW
     ''' <summary> 登録不可一覧の読み込み </summary>
     ''' <remarks>[登録不可番号]を「G_slstIgnoreList」に読み込み
     ''' </remarks>
-    Private Sub ReadIngoreList()
+    Private Sub ReadIgnoreList()
         Dim sWk As String
         Dim sTelNum As String
         Dim i As Short
@@ -274,7 +274,7 @@ Partial Friend Class frmWL21HW
         '---------------------------------
         ' 設定しない電話番号一覧を読み込み
         '---------------------------------
-        ReadIngoreList()
+        ReadIgnoreList()
 
         '---------------------------------
         '　フォーム上部における保守センタ番号の選択　Ver1.03

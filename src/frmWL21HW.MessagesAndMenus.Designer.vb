@@ -778,7 +778,7 @@ Partial Class frmWL21HW
 		Me.chkInAB1.TabIndex = 0
 		Me.chkInAB1.Text = "入力1"
 		Me.chkInAB1.UseVisualStyleBackColor = True
-		Me.GroupBox4.Controls.Add(Me.shkSMSKobetu)
+		Me.GroupBox4.Controls.Add(Me.chkSMSKobetu)
 	End Sub
 #End Region 
 End Class

@@ -70,7 +70,7 @@ Partial Friend Class frmWL21HW
 		Dim q As Short
 		
 		'単一宛て呼び出し
-		shkSMSKobetu.CheckState = IIf(mdlWL100FileIO.udtWL21HWNowCfg.blnOneOffCall, 1, 0)
+		chkSMSKobetu.CheckState = IIf(mdlWL100FileIO.udtWL21HWNowCfg.blnOneOffCall, 1, 0)
 		' Only 1 selects the individual end mode; every other value shows "notify all".
 		If mdlWL100FileIO.udtWL21HWNowCfg.intOnseiEnd = 1 Then
 			rdbTuujouKobetu.Checked = True

@@ -14,7 +14,7 @@ Partial Class frmWL21HW
     Friend WithEvents rdbTuujouKobetu As System.Windows.Forms.RadioButton
     Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
-    Friend WithEvents shkSMSKobetu As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSMSKobetu As System.Windows.Forms.CheckBox
     Friend WithEvents chkInAB8 As System.Windows.Forms.CheckBox
     Friend WithEvents chkInAB7 As System.Windows.Forms.CheckBox
     Friend WithEvents chkInAB6 As System.Windows.Forms.CheckBox

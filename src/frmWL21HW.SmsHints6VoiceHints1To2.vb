@@ -19,8 +19,8 @@ Partial Friend Class frmWL21HW
         ' another container breaks the hit test unless these sums change too. For example, a group
         ' box at (10,20) in a panel at (5,100) with a checkbox at (30,40) gives IN1x = 45 and IN1y
         ' = 160.
-        Dim gbsX As Integer = gpbSMSTel6.Location.X + pnlSMS.Location.X
-        Dim IN1x As Integer = gbsX + chkINSMS1(5).Location.X
+        Dim gpbX As Integer = gpbSMSTel6.Location.X + pnlSMS.Location.X
+        Dim IN1x As Integer = gpbX + chkINSMS1(5).Location.X
         Dim IN1y As Integer = gpbSMSTel6.Location.Y + pnlSMS.Location.Y + chkINSMS1(5).Location.Y
         Dim IN2x As Integer = gpbSMSTel6.Location.X + pnlSMS.Location.X + chkINSMS2(5).Location.X
         Dim IN2y As Integer = gpbSMSTel6.Location.Y + pnlSMS.Location.Y + chkINSMS2(5).Location.Y
@@ -203,8 +203,8 @@ Partial Friend Class frmWL21HW
     Private Sub _Frame2_1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _Frame2_1.MouseMove
         ' The offsets assume the form holds Picture1(0), which holds Frame2(1), which holds each
         ' checkbox. Any change in that nesting must be mirrored in these sums.
-        Dim gbsX As Integer = Frame2(1).Location.X + Picture1(0).Location.X
-        Dim IN1x As Integer = gbsX + chkIN1(0).Location.X
+        Dim gpbX As Integer = Frame2(1).Location.X + Picture1(0).Location.X
+        Dim IN1x As Integer = gpbX + chkIN1(0).Location.X
         Dim IN1y As Integer = Frame2(1).Location.Y + Picture1(0).Location.Y + chkIN1(0).Location.Y
         Dim IN2x As Integer = Frame2(1).Location.X + Picture1(0).Location.X + chkIN2(0).Location.X
         Dim IN2y As Integer = Frame2(1).Location.Y + Picture1(0).Location.Y + chkIN2(0).Location.Y

@@ -138,7 +138,7 @@
 	''' Each flag's name matches a control or control array declared above. The scalar flags start
 	''' as False and the String fields as Nothing until assigned.
 	''' </summary>
-	Private shkSMSKobetuIn As Boolean
+	Private chkSMSKobetuIn As Boolean
 	Private cmbTeikiDayIn As Boolean
 	Private cmbTeikiTimeIn As Boolean
 	Private rdbTuujouKobetuIn As Boolean

@@ -112,19 +112,19 @@ Module mdlComm
     Public Function G_CheckComm(ByVal intCommCh As Short, ByVal comList() As String) As Boolean
         ' The match is exact against "COM" plus the number, so case and spacing must match the
         ' list text. A list with no entries returns False.
-        Dim sw8c As Integer
+        Dim i As Integer
 
         G_CheckComm = False
-        For sw8c = 0 To UBound(comList)
+        For i = 0 To UBound(comList)
             ' Only indices 0 to 9 are examined, whatever the length of the list.
-            If sw8c > G_COMM_MAX_NUM Then
+            If i > G_COMM_MAX_NUM Then
                 Exit For
             End If
-            If comList(sw8c) = "COM" & CStr(intCommCh) Then
+            If comList(i) = "COM" & CStr(intCommCh) Then
                 G_CheckComm = True
                 Exit For
             End If
-        Next sw8c
+        Next i
     End Function
     '---------------------------------------------------------------------
     '機能：送信バッファのテスト
