@@ -22,16 +22,9 @@ Partial Friend Class frmWL21HW
 		Dim x6 As Integer
 		Dim x7 As Integer
 		Dim x8 As Integer
-		Dim x9 As Integer
-		Dim x10 As Integer
 		Dim x11 As Integer
 		Dim x12 As Integer
-		Dim x13 As Integer
-		Dim x14 As Integer
-		Dim x15 As Integer
-		Dim x16 As Integer
 		Dim x17 As Integer
-		Dim x18 As Integer
 		Dim y1 As Integer
 		Dim y2 As Integer
 		Dim y3 As Integer
@@ -40,12 +33,8 @@ Partial Friend Class frmWL21HW
 		Dim y6 As Integer
 		Dim y7 As Integer
 		Dim y8 As Integer
-		Dim y9 As Integer
-		Dim y10 As Integer
 		Dim y11 As Integer
 		Dim y12 As Integer
-		Dim y13 As Integer
-		Dim y14 As Integer
 		Dim y15 As Integer
 		
 		
@@ -326,16 +315,9 @@ Partial Friend Class frmWL21HW
 		Dim x6 As Integer
 		Dim x7 As Integer
 		Dim x8 As Integer
-		Dim x9 As Integer
-		Dim x10 As Integer
 		Dim x11 As Integer
 		Dim x12 As Integer
-		Dim x13 As Integer
-		Dim x14 As Integer
-		Dim x15 As Integer
-		Dim x16 As Integer
 		Dim x17 As Integer
-		Dim x18 As Integer
 		Dim y1 As Integer
 		Dim y2 As Integer
 		Dim y3 As Integer
@@ -344,12 +326,8 @@ Partial Friend Class frmWL21HW
 		Dim y6 As Integer
 		Dim y7 As Integer
 		Dim y8 As Integer
-		Dim y9 As Integer
-		Dim y10 As Integer
 		Dim y11 As Integer
 		Dim y12 As Integer
-		Dim y13 As Integer
-		Dim y14 As Integer
 		Dim y15 As Integer
 		
 		

@@ -271,7 +271,7 @@ Module mdlComm
         ' which bToTel reads back as "".
         Dim byteString() As Byte
         Dim tmpBB1, tmpBB2 As Byte
-        Dim i, j As Integer
+        Dim i As Integer
         byteString = System.Text.Encoding.ASCII.GetBytes(s)
         For i = 0 To 6
             If (i * 2) <= UBound(byteString) Then
@@ -297,7 +297,7 @@ Module mdlComm
     ''' </summary>
     Public Sub EEPtoIntSet()
         Dim tmpB, tmpB2 As Byte
-        Dim i, j, tmpI, tmpL, tmpChatT As Integer
+        Dim i, j, tmpI, tmpChatT As Integer
 
         'bit6不明なので無視
         '最初のＯＮまでの時間キーから
@@ -687,8 +687,7 @@ Module mdlComm
     ''' </summary>
     Public Sub IntSettoEEP()
         Dim tmpB, tmpB2 As Byte
-        Dim i, j, tmpI, tmpL, tmpChatT As Integer
-        Dim txtL() As Integer
+        Dim i, j, tmpI As Integer
 
 
         tmpEEPWD(0) = G_EEP_MAX_NUM

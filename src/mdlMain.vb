@@ -28,7 +28,6 @@ Module mdlMain
 
         Dim blnExistBmpStep1 As Boolean
         Dim blnExistBmpStep2 As Boolean
-        Dim blnExistBmpStep3 As Boolean
         Dim strBmpStep1 As String
         Dim strBmpStep2 As String
         Dim strBmpStep3 As String

@@ -430,7 +430,6 @@ Module mdlWL100FileIO
 	''' "2.02" and 202. Otherwise returns 0 and leaves G_strTipVersion unchanged.
 	''' </summary>
 	Public Function SetTipVersion(ByRef S As String) As Integer
-		Dim VerNum As Integer
 		Dim blnDigit1, blnDigit2, blnDigit3 As Boolean
 		blnDigit1 = mdlDelphi.IsDigit(Mid(S, 1, 1))
 		blnDigit2 = blnDigit1 And mdlDelphi.IsDigit(Mid(S, 2, 1))
@@ -1802,7 +1801,6 @@ jmpNext:
 		
 		'数字ダイアル番号以外の文字を含まず、２４文字以下の文字列が
 		'あればTRUE,それ以外の文字列かその他の文字数であればFALSE
-		Dim W As String
 		IsTelNumber = IsDialNumber(S)
 		' 24 characters is what a 12-byte phone slot holds at two digits per byte.
 		If Len(S) > 24 Then
