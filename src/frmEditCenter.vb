@@ -109,7 +109,7 @@ Friend Class frmEditCenter
         cmdOK.Enabled = IIf(Len(txtCmd.Text) <= 50, IsCmdString((txtCmd.Text)), False)
         lblCmd.ForeColor = System.Drawing.ColorTranslator.FromOle(IIf(cmdOK.Enabled, System.Drawing.ColorTranslator.ToOle(System.Drawing.SystemColors.ControlText), System.Drawing.ColorTranslator.ToOle(System.Drawing.Color.Red)))
         ' Q-Cast HW設置用の場合は外線発信用ボタンを隠す
-        cmdOuter.Enabled = G_intEditWlType = 5 And Not IsQCastThisCenterDial((txtCmd.Text))
+        cmdOuter.Enabled = G_intEditWlType = WL21HWA And Not IsQCastThisCenterDial((txtCmd.Text))
     End Sub
 
     Private Sub cmdOuter_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOuter.Click

@@ -796,7 +796,7 @@ Partial Friend Class frmWL21HW
 			If x > ctrlXA And x < ctrlXA + chkINSMS1(0).Size.Width And y > ctrlYA And y < ctrlYA + chkINSMS1(0).Size.Height Then
 				If chkINSMS1In(0) = False Then
 					ToolTip2.Active = True
-					ToolTip2.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & "チェックされた入力を監視し通報します。", Me, ctrlXA, ctrlYA + 50, intTtpTime)
+					ToolTip2.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & TTP_INCHK, Me, ctrlXA, ctrlYA + 50, intTtpTime)
 					chkINSMS1In(0) = True
 				End If
 			Else
@@ -810,7 +810,7 @@ Partial Friend Class frmWL21HW
 			If x > ctrlXB And x < ctrlXB + chkINSMS2(0).Size.Width And y > ctrlYB And y < ctrlYB + chkINSMS2(0).Size.Height Then
 				If chkINSMS2In(0) = False Then
 					ToolTip3.Active = True
-					ToolTip3.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & "チェックされた入力を監視し通報します。", Me, ctrlXB, ctrlYB + 50, intTtpTime)
+					ToolTip3.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & TTP_INCHK, Me, ctrlXB, ctrlYB + 50, intTtpTime)
 					chkINSMS2In(0) = True
 				End If
 			Else
@@ -824,7 +824,7 @@ Partial Friend Class frmWL21HW
 			If x > ctrlXC And x < ctrlXC + chkINSMS3(0).Size.Width And y > ctrlYC And y < ctrlYC + chkINSMS3(0).Size.Height Then
 				If chkINSMS3In(0) = False Then
 					ToolTip4.Active = True
-					ToolTip4.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & "チェックされた入力を監視し通報します。", Me, ctrlXC, ctrlYC + 50, intTtpTime)
+					ToolTip4.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & TTP_INCHK, Me, ctrlXC, ctrlYC + 50, intTtpTime)
 					chkINSMS3In(0) = True
 				End If
 			Else
@@ -838,7 +838,7 @@ Partial Friend Class frmWL21HW
 			If x > ctrlXD And x < ctrlXD + chkINSMS4(0).Size.Width And y > ctrlYD And y < ctrlYD + chkINSMS4(0).Size.Height Then
 				If chkINSMS4In(0) = False Then
 					ToolTip5.Active = True
-					ToolTip5.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & "チェックされた入力を監視し通報します。", Me, ctrlXD, ctrlYD + 50, intTtpTime)
+					ToolTip5.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & TTP_INCHK, Me, ctrlXD, ctrlYD + 50, intTtpTime)
 					chkINSMS4In(0) = True
 				End If
 			Else
@@ -852,7 +852,7 @@ Partial Friend Class frmWL21HW
 			If x > ctrlXE And x < ctrlXE + chkINSMS5(0).Size.Width And y > ctrlYE And y < ctrlYE + chkINSMS5(0).Size.Height Then
 				If chkINSMS5In(0) = False Then
 					ToolTip6.Active = True
-					ToolTip6.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & "チェックされた入力を監視し通報します。", Me, ctrlXE, ctrlYE + 50, intTtpTime)
+					ToolTip6.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & TTP_INCHK, Me, ctrlXE, ctrlYE + 50, intTtpTime)
 					chkINSMS5In(0) = True
 				End If
 			Else
@@ -866,7 +866,7 @@ Partial Friend Class frmWL21HW
 			If x > ctrlXF And x < ctrlXF + chkINSMS6(0).Size.Width And y > ctrlYF And y < ctrlYF + chkINSMS6(0).Size.Height Then
 				If chkINSMS6In(0) = False Then
 					ToolTip7.Active = True
-					ToolTip7.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & "チェックされた入力を監視し通報します。", Me, ctrlXF, ctrlYF + 50, intTtpTime)
+					ToolTip7.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & TTP_INCHK, Me, ctrlXF, ctrlYF + 50, intTtpTime)
 					chkINSMS6In(0) = True
 				End If
 			Else
@@ -880,7 +880,7 @@ Partial Friend Class frmWL21HW
 			If x > ctrlXG And x < ctrlXG + chkINSMS7(0).Size.Width And y > ctrlYG And y < ctrlYG + chkINSMS7(0).Size.Height Then
 				If chkINSMS7In(0) = False Then
 					ToolTip8.Active = True
-					ToolTip8.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & "チェックされた入力を監視し通報します。", Me, ctrlXG, ctrlYG + 50, intTtpTime)
+					ToolTip8.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & TTP_INCHK, Me, ctrlXG, ctrlYG + 50, intTtpTime)
 					chkINSMS7In(0) = True
 				End If
 			Else
@@ -894,7 +894,7 @@ Partial Friend Class frmWL21HW
 			If x > ctrlXH And x < ctrlXH + chkINSMS8(0).Size.Width And y > ctrlYH And y < ctrlYH + chkINSMS8(0).Size.Height Then
 				If chkINSMS8In(0) = False Then
 					ToolTip9.Active = True
-					ToolTip9.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & "チェックされた入力を監視し通報します。", Me, ctrlXH, ctrlYH + 50, intTtpTime)
+					ToolTip9.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & TTP_INCHK, Me, ctrlXH, ctrlYH + 50, intTtpTime)
 					chkINSMS8In(0) = True
 				End If
 			Else
@@ -909,7 +909,7 @@ Partial Friend Class frmWL21HW
 			If x > ctrlXI And x < ctrlXI + chkTeikiSMS(0).Size.Width And y > ctrlYI And y < ctrlYI + chkTeikiSMS(0).Size.Height Then
 				If chkTeikiSMSIn(0) = False Then
 					ToolTip10.Active = True
-					ToolTip10.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & "定期通報する場合はチェックしてください。", Me, ctrlXI, ctrlYI + 50, intTtpTime)
+					ToolTip10.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & TTP_TEIKICHK, Me, ctrlXI, ctrlYI + 50, intTtpTime)
 					chkTeikiSMSIn(0) = True
 				End If
 			Else
@@ -923,7 +923,7 @@ Partial Friend Class frmWL21HW
 			If x > ctrlXJ And x < ctrlXJ + chkTeihukuSMS(0).Size.Width And y > ctrlYJ And y < ctrlYJ + chkTeihukuSMS(0).Size.Height Then
 				If chkTeihukuSMSIN(0) = False Then
 					ToolTip11.Active = True
-					ToolTip11.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & "停電復電時に通報する場合はチェックしてください。", Me, ctrlXJ, ctrlYJ + 50, intTtpTime)
+					ToolTip11.Show("通報先１のSMS電話番号が設定されているときに有効です。" & Chr(13) & Chr(10) & TTP_TEIHUKUCHK, Me, ctrlXJ, ctrlYJ + 50, intTtpTime)
 					chkTeihukuSMSIN(0) = True
 				End If
 			Else

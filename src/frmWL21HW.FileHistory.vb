@@ -13,7 +13,7 @@ Partial Friend Class frmWL21HW
 			
 			.Path = GetIniFileName
 			.Read()
-			.Section = "履歴"
+			.Section = GSTR_FILE_SECTION
 			' Replaces the whole list, so earlier in-memory entries are discarded.
 			M_slstFileHistory = New CStringList
 			
@@ -40,7 +40,7 @@ Partial Friend Class frmWL21HW
 			
 			.Path = GetIniFileName
 			.Read()
-			.Section = "履歴"
+			.Section = GSTR_FILE_SECTION
 			
 			' Writes FILE0 upward in list order, so FILE0 is always the most recent file.
 			For i = 0 To M_slstFileHistory.Count - 1

@@ -255,7 +255,7 @@ Partial Friend Class frmWL21HW
 				rdbTuujouKobetu.Enabled = True
 				rdbTuuhouAll.Enabled = True
 			End If
-			If G_intEditWlType = 5 Then GoTo 7113
+			If G_intEditWlType = WL21HWA Then GoTo 7113
 			
 		End If
 		
@@ -518,7 +518,7 @@ Err_Renamed:
             If DoFileOpen(dlgFileActionOpen.FileName) Then
                 UpdateControls()
             Else
-                MsgBox(dlgFileActionOpen.FileName & "は開けませんでした", MsgBoxStyle.Exclamation, "WL21N設定")
+                MsgBox(dlgFileActionOpen.FileName & "は開けませんでした", MsgBoxStyle.Exclamation, APPLICATION_TITLE)
             End If
 		End If
 		
@@ -582,7 +582,7 @@ Err_Renamed:
 		If DoFileOpen(sFile) Then
 			UpdateControls()
 		Else
-			MsgBox(sFile & "は開けませんでした", MsgBoxStyle.Exclamation, "WL21N設定")
+			MsgBox(sFile & "は開けませんでした", MsgBoxStyle.Exclamation, APPLICATION_TITLE)
 		End If
 	End Sub
 	

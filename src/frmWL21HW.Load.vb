@@ -17,7 +17,7 @@ Partial Friend Class frmWL21HW
         oIniFile.Read()
 
         ' [電話番号情報]セクションの読み込み
-        oIniFile.Section = "電話番号情報"
+        oIniFile.Section = GSTR_TEL_NUMBER_SECTION
         ' The list is rebuilt on every call, so entries from a previous load are not kept.
         M_slstProvider = New CStringList
         ' The duplicate mode is set before any AddObject call, so it applies to every key read
@@ -38,7 +38,7 @@ Partial Friend Class frmWL21HW
         M_slstProvider.Sorted = True
 
         ' [会社情報]セクションの読み込み
-        oIniFile.Section = "会社情報"
+        oIniFile.Section = GSTR_CORP_INFO_SECTION
         ' [会社情報] is read from the same file already loaded in oIniFile; only Section changes.
         M_slstProvCenter = New CStringList
         M_slstProvCenter.Duplicates = CStringList.TDuplicates.dupError
@@ -102,7 +102,7 @@ Partial Friend Class frmWL21HW
         Dim oIniFile As New Cls_Ini
         oIniFile.Path = GetCfgFileName()
         oIniFile.Read()
-        oIniFile.Section = "登録不可番号"
+        oIniFile.Section = GSTR_IGNORE_NUMBER_SECTION
         ' The list is rebuilt on every call.
         G_slstIgnoreList = New CStringList
         iCount = oIniFile.KeyCount(-1, oIniFile.Section)
@@ -132,7 +132,7 @@ Partial Friend Class frmWL21HW
         oIniFile.Read()
 
         ' [文字数制限]セクションの読み込み
-        oIniFile.Section = "文字数制限"
+        oIniFile.Section = GSTR_MOJI_LIMIT_SECTION
         ' The caller's flag is saved so that it can be restored afterwards rather than forced to
         ' True. During Load it is already False.
         blnWk = IsUpdateControls
@@ -173,12 +173,12 @@ Partial Friend Class frmWL21HW
         udtUseList = New Cls_Ini
         udtUseList.Path = GetCfgFileName()
         udtUseList.Read()
-        ' Type 5 reads [手順文字列Ａ]; every other type reads [手順文字列Ｄ]. IIf evaluates both branches,
-        ' which is harmless here because both are string literals.
-        udtUseList.Section = IIf(G_intEditWlType = 5, "手順文字列Ａ", "手順文字列Ｄ")
+        ' WL21HWA reads [手順文字列Ａ]; every other type reads [手順文字列Ｄ]. IIf evaluates both branches,
+        ' which is harmless here because both are constants.
+        udtUseList.Section = IIf(G_intEditWlType = WL21HWA, GSTR_PROCESS_STRING_A_SECTION, GSTR_PROCESS_STRING_D_SECTION)
         ' A missing key gives an empty string rather than an error.
-        M_sFreeTelCommand = udtUseList.GetString("タダ電通報", "")
-        M_sToneModemCommand = udtUseList.GetString("トーンモデム", "")
+        M_sFreeTelCommand = udtUseList.GetString(GSTR_FREETEL_COMMAND, "")
+        M_sToneModemCommand = udtUseList.GetString(GSTR_TONEMODEM_COMMAND, "")
     End Sub
 
 #End Region
@@ -232,8 +232,8 @@ Partial Friend Class frmWL21HW
         Me.chkTeihukuIN.Initialize()
 
         ' ＷＬの種類が未決定の場合、ＷＬ１０　ＨＷに設定
-        If G_intEditWlType <> 5 And G_intEditWlType <> 6 Then
-            G_intEditWlType = 5
+        If G_intEditWlType <> WL21HWA And G_intEditWlType <> WL21HWD Then
+            G_intEditWlType = WL21HWA
         End If
 
         '---------------------------------

@@ -196,28 +196,28 @@ Partial Friend Class frmWL21HW
 	Public Sub mnuSendData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSendData.Click
 		'送信先が設定されているか確認
 		If chkTelSetting = - 1 Then
-			MsgBox("通報先の電話番号が設定されていません。OKをクリックしてやり直してください")
+			MsgBox(G_NOTELNO_MESS)
 			Exit Sub
 		End If
 		
 		' 1 means a voice number has no alarm selected, 2 means an SMS number has none.
 		If chkSettingNew() = 1 Then
-			MsgBox("音声通報先に警報の指定がありません。OKをクリックしてやり直してください")
+			MsgBox(G_NOTUUHOCHK_MESS)
 			Exit Sub
 		ElseIf chkSettingNew() = 2 Then 
-			MsgBox("SMS通報先に警報の指定がありません。OKをクリックしてやり直してください")
+			MsgBox(G_NOTUUHOCHKSMS_MESS)
 			Exit Sub
 		End If
 		
 		'SMSでメッセージ空のものがあるか確認
 		If chkSMSMess() <> "" Then
-			MsgBox(chkSMSMess() & "のメッセージ文がありません。OKをクリックしてやり直してください")
+			MsgBox(chkSMSMess() & G_NOTSMSMESS_MESS)
 			Exit Sub
 		End If
 		
 		'SMS定期通報時刻が未設定か確認
 		If chkTeikiTimeSetting = - 1 Then
-			MsgBox("SMS定期通報時刻が設定されていません。OKをクリックしてやり直してください")
+			MsgBox(G_NOTEIKITIME_MESS)
 			Exit Sub
 		End If
 		

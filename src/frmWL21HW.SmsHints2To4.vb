@@ -76,7 +76,7 @@ Partial Friend Class frmWL21HW
                     ToolTip2.Active = True
                     ' Position is relative to the form, 50 pixels below the box's top edge. With
                     ' the numbers above, the hint appears at (35, 320).
-                    ToolTip2.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x1, y1 + 50, intTtpTime)
+                    ToolTip2.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x1, y1 + 50, intTtpTime)
                     chkINSMS1In(1) = True
                 End If
             Else
@@ -93,7 +93,7 @@ Partial Friend Class frmWL21HW
             If xCur > x2 And xCur < x2 + chkINSMS2(1).Size.Width And yCur > y2 And yCur < y2 + chkINSMS2(1).Size.Height Then
                 If chkINSMS2In(1) = False Then
                     ToolTip3.Active = True
-                    ToolTip3.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x2, y2 + 50, intTtpTime)
+                    ToolTip3.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x2, y2 + 50, intTtpTime)
                     chkINSMS2In(1) = True
                 End If
             Else
@@ -109,7 +109,7 @@ Partial Friend Class frmWL21HW
             If xCur > x3 And xCur < x3 + chkINSMS3(1).Size.Width And yCur > y3 And yCur < y3 + chkINSMS3(1).Size.Height Then
                 If chkINSMS3In(1) = False Then
                     ToolTip4.Active = True
-                    ToolTip4.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x3, y3 + 50, intTtpTime)
+                    ToolTip4.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x3, y3 + 50, intTtpTime)
                     chkINSMS3In(1) = True
                 End If
             Else
@@ -125,7 +125,7 @@ Partial Friend Class frmWL21HW
             If xCur > x4 And xCur < x4 + chkINSMS4(1).Size.Width And yCur > y4 And yCur < y4 + chkINSMS4(1).Size.Height Then
                 If chkINSMS4In(1) = False Then
                     ToolTip5.Active = True
-                    ToolTip5.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x4, y4 + 50, intTtpTime)
+                    ToolTip5.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x4, y4 + 50, intTtpTime)
                     chkINSMS4In(1) = True
                 End If
             Else
@@ -141,7 +141,7 @@ Partial Friend Class frmWL21HW
             If xCur > x5 And xCur < x5 + chkINSMS5(1).Size.Width And yCur > y5 And yCur < y5 + chkINSMS5(1).Size.Height Then
                 If chkINSMS5In(1) = False Then
                     ToolTip6.Active = True
-                    ToolTip6.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x5, y5 + 50, intTtpTime)
+                    ToolTip6.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x5, y5 + 50, intTtpTime)
                     chkINSMS5In(1) = True
                 End If
             Else
@@ -157,7 +157,7 @@ Partial Friend Class frmWL21HW
             If xCur > x6 And xCur < x6 + chkINSMS6(1).Size.Width And yCur > y6 And yCur < y6 + chkINSMS6(1).Size.Height Then
                 If chkINSMS6In(1) = False Then
                     ToolTip7.Active = True
-                    ToolTip7.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x6, y6 + 50, intTtpTime)
+                    ToolTip7.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x6, y6 + 50, intTtpTime)
                     chkINSMS6In(1) = True
                 End If
             Else
@@ -173,7 +173,7 @@ Partial Friend Class frmWL21HW
             If xCur > x7 And xCur < x7 + chkINSMS7(1).Size.Width And yCur > y7 And yCur < y7 + chkINSMS7(1).Size.Height Then
                 If chkINSMS7In(1) = False Then
                     ToolTip8.Active = True
-                    ToolTip8.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x7, y7 + 50, intTtpTime)
+                    ToolTip8.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x7, y7 + 50, intTtpTime)
                     chkINSMS7In(1) = True
                 End If
             Else
@@ -189,7 +189,7 @@ Partial Friend Class frmWL21HW
             If xCur > x8 And xCur < x8 + chkINSMS8(1).Size.Width And yCur > y8 And yCur < y8 + chkINSMS8(1).Size.Height Then
                 If chkINSMS8In(1) = False Then
                     ToolTip9.Active = True
-                    ToolTip9.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x8, y8 + 50, intTtpTime)
+                    ToolTip9.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x8, y8 + 50, intTtpTime)
                     chkINSMS8In(1) = True
                 End If
             Else
@@ -207,7 +207,7 @@ Partial Friend Class frmWL21HW
                 ' array.
                 If chkTeikiSMSIn(1) = False Then
                     ToolTip10.Active = True
-                    ToolTip10.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & "定期通報する場合はチェックしてください。", Me, xTeiki, yTeiki + 50, intTtpTime)
+                    ToolTip10.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_TEIKICHK, Me, xTeiki, yTeiki + 50, intTtpTime)
                     chkTeikiSMSIn(1) = True
                 End If
             Else
@@ -225,7 +225,7 @@ Partial Friend Class frmWL21HW
                 ' chkTeihukuSMSIN, spelled with a capital IN.
                 If chkTeihukuSMSIN(1) = False Then
                     ToolTip11.Active = True
-                    ToolTip11.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & "停電復電時に通報する場合はチェックしてください。", Me, xTeihuku, yTeihuku + 50, intTtpTime)
+                    ToolTip11.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_TEIHUKUCHK, Me, xTeihuku, yTeihuku + 50, intTtpTime)
                     chkTeihukuSMSIN(1) = True
                 End If
             Else
@@ -323,7 +323,7 @@ Partial Friend Class frmWL21HW
                     ToolTip2.Active = True
                     ' ToolTip2 is also used by input 1 of contact 2. Showing it here replaces any
                     ' hint that contact 2 left on it.
-                    ToolTip2.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x1, y1 + 50, intTtpTime)
+                    ToolTip2.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x1, y1 + 50, intTtpTime)
                     chkINSMS1In(2) = True
                 End If
             Else
@@ -340,7 +340,7 @@ Partial Friend Class frmWL21HW
             If xCur > x2 And xCur < x2 + chkINSMS2(2).Size.Width And yCur > y2 And yCur < y2 + chkINSMS2(2).Size.Height Then
                 If chkINSMS2In(2) = False Then
                     ToolTip3.Active = True
-                    ToolTip3.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x2, y2 + 50, intTtpTime)
+                    ToolTip3.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x2, y2 + 50, intTtpTime)
                     chkINSMS2In(2) = True
                 End If
             Else
@@ -356,7 +356,7 @@ Partial Friend Class frmWL21HW
             If xCur > x3 And xCur < x3 + chkINSMS3(2).Size.Width And yCur > y3 And yCur < y3 + chkINSMS3(2).Size.Height Then
                 If chkINSMS3In(2) = False Then
                     ToolTip4.Active = True
-                    ToolTip4.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x3, y3 + 50, intTtpTime)
+                    ToolTip4.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x3, y3 + 50, intTtpTime)
                     chkINSMS3In(2) = True
                 End If
             Else
@@ -372,7 +372,7 @@ Partial Friend Class frmWL21HW
             If xCur > x4 And xCur < x4 + chkINSMS4(2).Size.Width And yCur > y4 And yCur < y4 + chkINSMS4(2).Size.Height Then
                 If chkINSMS4In(2) = False Then
                     ToolTip5.Active = True
-                    ToolTip5.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x4, y4 + 50, intTtpTime)
+                    ToolTip5.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x4, y4 + 50, intTtpTime)
                     chkINSMS4In(2) = True
                 End If
             Else
@@ -388,7 +388,7 @@ Partial Friend Class frmWL21HW
             If xCur > x5 And xCur < x5 + chkINSMS5(2).Size.Width And yCur > y5 And yCur < y5 + chkINSMS5(2).Size.Height Then
                 If chkINSMS5In(2) = False Then
                     ToolTip6.Active = True
-                    ToolTip6.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x5, y5 + 50, intTtpTime)
+                    ToolTip6.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x5, y5 + 50, intTtpTime)
                     chkINSMS5In(2) = True
                 End If
             Else
@@ -404,7 +404,7 @@ Partial Friend Class frmWL21HW
             If xCur > x6 And xCur < x6 + chkINSMS6(2).Size.Width And yCur > y6 And yCur < y6 + chkINSMS6(2).Size.Height Then
                 If chkINSMS6In(2) = False Then
                     ToolTip7.Active = True
-                    ToolTip7.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x6, y6 + 50, intTtpTime)
+                    ToolTip7.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x6, y6 + 50, intTtpTime)
                     chkINSMS6In(2) = True
                 End If
             Else
@@ -420,7 +420,7 @@ Partial Friend Class frmWL21HW
             If xCur > x7 And xCur < x7 + chkINSMS7(2).Size.Width And yCur > y7 And yCur < y7 + chkINSMS7(2).Size.Height Then
                 If chkINSMS7In(2) = False Then
                     ToolTip8.Active = True
-                    ToolTip8.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x7, y7 + 50, intTtpTime)
+                    ToolTip8.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x7, y7 + 50, intTtpTime)
                     chkINSMS7In(2) = True
                 End If
             Else
@@ -436,7 +436,7 @@ Partial Friend Class frmWL21HW
             If xCur > x8 And xCur < x8 + chkINSMS8(2).Size.Width And yCur > y8 And yCur < y8 + chkINSMS8(2).Size.Height Then
                 If chkINSMS8In(2) = False Then
                     ToolTip9.Active = True
-                    ToolTip9.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x8, y8 + 50, intTtpTime)
+                    ToolTip9.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x8, y8 + 50, intTtpTime)
                     chkINSMS8In(2) = True
                 End If
             Else
@@ -453,7 +453,7 @@ Partial Friend Class frmWL21HW
                 ' The status report box for contact 3 uses ToolTip10, shared with contact 2.
                 If chkTeikiSMSIn(2) = False Then
                     ToolTip10.Active = True
-                    ToolTip10.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & "定期通報する場合はチェックしてください。", Me, xTeiki, yTeiki + 50, intTtpTime)
+                    ToolTip10.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_TEIKICHK, Me, xTeiki, yTeiki + 50, intTtpTime)
                     chkTeikiSMSIn(2) = True
                 End If
             Else
@@ -470,7 +470,7 @@ Partial Friend Class frmWL21HW
                 ' The power-failure box for contact 3 uses ToolTip11, shared with contact 2.
                 If chkTeihukuSMSIN(2) = False Then
                     ToolTip11.Active = True
-                    ToolTip11.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & "停電復電時に通報する場合はチェックしてください。", Me, xTeihuku, yTeihuku + 50, intTtpTime)
+                    ToolTip11.Show("通報先３のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_TEIHUKUCHK, Me, xTeihuku, yTeihuku + 50, intTtpTime)
                     chkTeihukuSMSIN(2) = True
                 End If
             Else

@@ -62,7 +62,7 @@ Partial Friend Class frmWL21HW
                     ' The tooltip appears 50 pixels below the checkbox's top edge and stays for
                     ' intTtpTime milliseconds. With T1 = 260, it sits at y = 310 in the form.
                     ToolTip2.Show("通報先４のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "チェックされた入力を監視し通報します。", Me, L1, T1 + 50, intTtpTime)
+                             TTP_INCHK, Me, L1, T1 + 50, intTtpTime)
                     chkINSMS1In(3) = True
                 End If
             Else
@@ -78,7 +78,7 @@ Partial Friend Class frmWL21HW
                 If chkINSMS2In(3) = False Then
                     ToolTip3.Active = True
                     ToolTip3.Show("通報先４のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "チェックされた入力を監視し通報します。", Me, L2, T2 + 50, intTtpTime)
+                             TTP_INCHK, Me, L2, T2 + 50, intTtpTime)
                     chkINSMS2In(3) = True
                 End If
             Else
@@ -92,7 +92,7 @@ Partial Friend Class frmWL21HW
                 If chkINSMS3In(3) = False Then
                     ToolTip4.Active = True
                     ToolTip4.Show("通報先４のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "チェックされた入力を監視し通報します。", Me, L3, T3 + 50, intTtpTime)
+                             TTP_INCHK, Me, L3, T3 + 50, intTtpTime)
                     chkINSMS3In(3) = True
                 End If
             Else
@@ -106,7 +106,7 @@ Partial Friend Class frmWL21HW
                 If chkINSMS4In(3) = False Then
                     ToolTip5.Active = True
                     ToolTip5.Show("通報先４のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "チェックされた入力を監視し通報します。", Me, L4, T4 + 50, intTtpTime)
+                             TTP_INCHK, Me, L4, T4 + 50, intTtpTime)
                     chkINSMS4In(3) = True
                 End If
             Else
@@ -120,7 +120,7 @@ Partial Friend Class frmWL21HW
                 If chkINSMS5In(3) = False Then
                     ToolTip6.Active = True
                     ToolTip6.Show("通報先４のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "チェックされた入力を監視し通報します。", Me, L5, T5 + 50, intTtpTime)
+                             TTP_INCHK, Me, L5, T5 + 50, intTtpTime)
                     chkINSMS5In(3) = True
                 End If
             Else
@@ -134,7 +134,7 @@ Partial Friend Class frmWL21HW
                 If chkINSMS6In(3) = False Then
                     ToolTip7.Active = True
                     ToolTip7.Show("通報先４のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "チェックされた入力を監視し通報します。", Me, L6, T6 + 50, intTtpTime)
+                             TTP_INCHK, Me, L6, T6 + 50, intTtpTime)
                     chkINSMS6In(3) = True
                 End If
             Else
@@ -148,7 +148,7 @@ Partial Friend Class frmWL21HW
                 If chkINSMS7In(3) = False Then
                     ToolTip8.Active = True
                     ToolTip8.Show("通報先４のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "チェックされた入力を監視し通報します。", Me, L7, T7 + 50, intTtpTime)
+                             TTP_INCHK, Me, L7, T7 + 50, intTtpTime)
                     chkINSMS7In(3) = True
                 End If
             Else
@@ -162,7 +162,7 @@ Partial Friend Class frmWL21HW
                 If chkINSMS8In(3) = False Then
                     ToolTip9.Active = True
                     ToolTip9.Show("通報先４のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "チェックされた入力を監視し通報します。", Me, L8, T8 + 50, intTtpTime)
+                             TTP_INCHK, Me, L8, T8 + 50, intTtpTime)
                     chkINSMS8In(3) = True
                 End If
             Else
@@ -178,7 +178,7 @@ Partial Friend Class frmWL21HW
                 If chkTeikiSMSIn(3) = False Then
                     ToolTip10.Active = True
                     ToolTip10.Show("通報先４のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "定期通報する場合はチェックしてください。", Me, LTik, TTik + 50, intTtpTime)
+                             TTP_TEIKICHK, Me, LTik, TTik + 50, intTtpTime)
                     chkTeikiSMSIn(3) = True
                 End If
             Else
@@ -192,7 +192,7 @@ Partial Friend Class frmWL21HW
                 If chkTeihukuSMSIN(3) = False Then
                     ToolTip11.Active = True
                     ToolTip11.Show("通報先４のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "停電復電時に通報する場合はチェックしてください。", Me, LTfk, TTfk + 50, intTtpTime)
+                             TTP_TEIHUKUCHK, Me, LTfk, TTfk + 50, intTtpTime)
                     chkTeihukuSMSIN(3) = True
                 End If
             Else
@@ -276,7 +276,7 @@ Partial Friend Class frmWL21HW
                     ' The recipient number in the text is the only difference from the group box 4
                     ' message.
                     ToolTip2.Show("通報先５のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "チェックされた入力を監視し通報します。", Me, L1, T1 + 50, intTtpTime)
+                             TTP_INCHK, Me, L1, T1 + 50, intTtpTime)
                     chkINSMS1In(4) = True
                 End If
             Else
@@ -290,7 +290,7 @@ Partial Friend Class frmWL21HW
                 If chkINSMS2In(4) = False Then
                     ToolTip3.Active = True
                     ToolTip3.Show("通報先５のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "チェックされた入力を監視し通報します。", Me, L2, T2 + 50, intTtpTime)
+                             TTP_INCHK, Me, L2, T2 + 50, intTtpTime)
                     chkINSMS2In(4) = True
                 End If
             Else
@@ -304,7 +304,7 @@ Partial Friend Class frmWL21HW
                 If chkINSMS3In(4) = False Then
                     ToolTip4.Active = True
                     ToolTip4.Show("通報先５のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "チェックされた入力を監視し通報します。", Me, L3, T3 + 50, intTtpTime)
+                             TTP_INCHK, Me, L3, T3 + 50, intTtpTime)
                     chkINSMS3In(4) = True
                 End If
             Else
@@ -318,7 +318,7 @@ Partial Friend Class frmWL21HW
                 If chkINSMS4In(4) = False Then
                     ToolTip5.Active = True
                     ToolTip5.Show("通報先５のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "チェックされた入力を監視し通報します。", Me, L4, T4 + 50, intTtpTime)
+                             TTP_INCHK, Me, L4, T4 + 50, intTtpTime)
                     chkINSMS4In(4) = True
                 End If
             Else
@@ -332,7 +332,7 @@ Partial Friend Class frmWL21HW
                 If chkINSMS5In(4) = False Then
                     ToolTip6.Active = True
                     ToolTip6.Show("通報先５のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "チェックされた入力を監視し通報します。", Me, L5, T5 + 50, intTtpTime)
+                             TTP_INCHK, Me, L5, T5 + 50, intTtpTime)
                     chkINSMS5In(4) = True
                 End If
             Else
@@ -346,7 +346,7 @@ Partial Friend Class frmWL21HW
                 If chkINSMS6In(4) = False Then
                     ToolTip7.Active = True
                     ToolTip7.Show("通報先５のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "チェックされた入力を監視し通報します。", Me, L6, T6 + 50, intTtpTime)
+                             TTP_INCHK, Me, L6, T6 + 50, intTtpTime)
                     chkINSMS6In(4) = True
                 End If
             Else
@@ -360,7 +360,7 @@ Partial Friend Class frmWL21HW
                 If chkINSMS7In(4) = False Then
                     ToolTip8.Active = True
                     ToolTip8.Show("通報先５のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "チェックされた入力を監視し通報します。", Me, L7, T7 + 50, intTtpTime)
+                             TTP_INCHK, Me, L7, T7 + 50, intTtpTime)
                     chkINSMS7In(4) = True
                 End If
             Else
@@ -374,7 +374,7 @@ Partial Friend Class frmWL21HW
                 If chkINSMS8In(4) = False Then
                     ToolTip9.Active = True
                     ToolTip9.Show("通報先５のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "チェックされた入力を監視し通報します。", Me, L8, T8 + 50, intTtpTime)
+                             TTP_INCHK, Me, L8, T8 + 50, intTtpTime)
                     chkINSMS8In(4) = True
                 End If
             Else
@@ -388,7 +388,7 @@ Partial Friend Class frmWL21HW
                 If chkTeikiSMSIn(4) = False Then
                     ToolTip10.Active = True
                     ToolTip10.Show("通報先５のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "定期通報する場合はチェックしてください。", Me, LTik, TTik + 50, intTtpTime)
+                             TTP_TEIKICHK, Me, LTik, TTik + 50, intTtpTime)
                     chkTeikiSMSIn(4) = True
                 End If
             Else
@@ -402,7 +402,7 @@ Partial Friend Class frmWL21HW
                 If chkTeihukuSMSIN(4) = False Then
                     ToolTip11.Active = True
                     ToolTip11.Show("通報先５のSMS電話番号が設定されているときに有効です。" & vbCrLf & _
-                             "停電復電時に通報する場合はチェックしてください。", Me, LTfk, TTfk + 50, intTtpTime)
+                             TTP_TEIHUKUCHK, Me, LTfk, TTfk + 50, intTtpTime)
                     chkTeihukuSMSIN(4) = True
                 End If
             Else

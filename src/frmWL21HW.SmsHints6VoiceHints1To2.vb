@@ -59,7 +59,7 @@ Partial Friend Class frmWL21HW
                     ToolTip2.Active = True
                     ' The hint is placed in form coordinates at the checkbox's left edge, 50
                     ' pixels below its top. With the example above it appears at (45,210).
-                    ToolTip2.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, IN1x, IN1y + 50, intTtpTime)
+                    ToolTip2.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, IN1x, IN1y + 50, intTtpTime)
                     chkINSMS1In(5) = True
                 End If
             Else
@@ -74,7 +74,7 @@ Partial Friend Class frmWL21HW
             If MouseX > IN2x And MouseX < IN2x + chkINSMS2(5).Size.Width And MouseY > IN2y And MouseY < IN2y + chkINSMS2(5).Size.Height Then
                 If chkINSMS2In(5) = False Then
                     ToolTip3.Active = True
-                    ToolTip3.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, IN2x, IN2y + 50, intTtpTime)
+                    ToolTip3.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, IN2x, IN2y + 50, intTtpTime)
                     chkINSMS2In(5) = True
                 End If
             Else
@@ -87,7 +87,7 @@ Partial Friend Class frmWL21HW
             If MouseX > IN3x And MouseX < IN3x + chkINSMS3(5).Size.Width And MouseY > IN3y And MouseY < IN3y + chkINSMS3(5).Size.Height Then
                 If chkINSMS3In(5) = False Then
                     ToolTip4.Active = True
-                    ToolTip4.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, IN3x, IN3y + 50, intTtpTime)
+                    ToolTip4.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, IN3x, IN3y + 50, intTtpTime)
                     chkINSMS3In(5) = True
                 End If
             Else
@@ -100,7 +100,7 @@ Partial Friend Class frmWL21HW
             If MouseX > IN4x And MouseX < IN4x + chkINSMS4(5).Size.Width And MouseY > IN4y And MouseY < IN4y + chkINSMS4(5).Size.Height Then
                 If chkINSMS4In(5) = False Then
                     ToolTip5.Active = True
-                    ToolTip5.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, IN4x, IN4y + 50, intTtpTime)
+                    ToolTip5.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, IN4x, IN4y + 50, intTtpTime)
                     chkINSMS4In(5) = True
                 End If
             Else
@@ -113,7 +113,7 @@ Partial Friend Class frmWL21HW
             If MouseX > IN5x And MouseX < IN5x + chkINSMS5(5).Size.Width And MouseY > IN5y And MouseY < IN5y + chkINSMS5(5).Size.Height Then
                 If chkINSMS5In(5) = False Then
                     ToolTip6.Active = True
-                    ToolTip6.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, IN5x, IN5y + 50, intTtpTime)
+                    ToolTip6.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, IN5x, IN5y + 50, intTtpTime)
                     chkINSMS5In(5) = True
                 End If
             Else
@@ -126,7 +126,7 @@ Partial Friend Class frmWL21HW
             If MouseX > IN6x And MouseX < IN6x + chkINSMS6(5).Size.Width And MouseY > IN6y And MouseY < IN6y + chkINSMS6(5).Size.Height Then
                 If chkINSMS6In(5) = False Then
                     ToolTip7.Active = True
-                    ToolTip7.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, IN6x, IN6y + 50, intTtpTime)
+                    ToolTip7.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, IN6x, IN6y + 50, intTtpTime)
                     chkINSMS6In(5) = True
                 End If
             Else
@@ -139,7 +139,7 @@ Partial Friend Class frmWL21HW
             If MouseX > IN7x And MouseX < IN7x + chkINSMS7(5).Size.Width And MouseY > IN7y And MouseY < IN7y + chkINSMS7(5).Size.Height Then
                 If chkINSMS7In(5) = False Then
                     ToolTip8.Active = True
-                    ToolTip8.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, IN7x, IN7y + 50, intTtpTime)
+                    ToolTip8.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, IN7x, IN7y + 50, intTtpTime)
                     chkINSMS7In(5) = True
                 End If
             Else
@@ -152,7 +152,7 @@ Partial Friend Class frmWL21HW
             If MouseX > IN8x And MouseX < IN8x + chkINSMS8(5).Size.Width And MouseY > IN8y And MouseY < IN8y + chkINSMS8(5).Size.Height Then
                 If chkINSMS8In(5) = False Then
                     ToolTip9.Active = True
-                    ToolTip9.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, IN8x, IN8y + 50, intTtpTime)
+                    ToolTip9.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, IN8x, IN8y + 50, intTtpTime)
                     chkINSMS8In(5) = True
                 End If
             Else
@@ -168,7 +168,7 @@ Partial Friend Class frmWL21HW
             If MouseX > Zen1x And MouseX < Zen1x + chkTeikiSMS(5).Size.Width And MouseY > Zen1y And MouseY < Zen1y + chkTeikiSMS(5).Size.Height Then
                 If chkTeikiSMSIn(5) = False Then
                     ToolTip10.Active = True
-                    ToolTip10.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & "定期通報する場合はチェックしてください。", Me, Zen1x, Zen1y + 50, intTtpTime)
+                    ToolTip10.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_TEIKICHK, Me, Zen1x, Zen1y + 50, intTtpTime)
                     chkTeikiSMSIn(5) = True
                 End If
             Else
@@ -182,7 +182,7 @@ Partial Friend Class frmWL21HW
             If MouseX > Tei1x And MouseX < Tei1x + chkTeihukuSMS(5).Size.Width And MouseY > Tei1y And MouseY < Tei1y + chkTeihukuSMS(5).Size.Height Then
                 If chkTeihukuSMSIN(5) = False Then
                     ToolTip11.Active = True
-                    ToolTip11.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & "停電復電時に通報する場合はチェックしてください。", Me, Tei1x, Tei1y + 50, intTtpTime)
+                    ToolTip11.Show("通報先６のSMS電話番号が設定されているときに有効です。" & vbCrLf & TTP_TEIHUKUCHK, Me, Tei1x, Tei1y + 50, intTtpTime)
                     chkTeihukuSMSIN(5) = True
                 End If
             Else
@@ -232,7 +232,7 @@ Partial Friend Class frmWL21HW
                 If chkIN1In(0) = False Then
 
                     ToolTip2.Active = True
-                    ToolTip2.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, IN1x, IN1y + 50, intTtpTime)
+                    ToolTip2.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, IN1x, IN1y + 50, intTtpTime)
                     chkIN1In(0) = True
                 End If
             Else
@@ -245,7 +245,7 @@ Partial Friend Class frmWL21HW
             If MouseX > IN2x And MouseX < IN2x + chkIN2(0).Size.Width And MouseY > IN2y And MouseY < IN2y + chkIN2(0).Size.Height Then
                 If chkIN2In(0) = False Then
                     ToolTip3.Active = True
-                    ToolTip3.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, IN2x, IN2y + 50, intTtpTime)
+                    ToolTip3.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, IN2x, IN2y + 50, intTtpTime)
                     chkIN2In(0) = True
                 End If
             Else
@@ -258,7 +258,7 @@ Partial Friend Class frmWL21HW
             If MouseX > IN3x And MouseX < IN3x + chkIN3(0).Size.Width And MouseY > IN3y And MouseY < IN3y + chkIN3(0).Size.Height Then
                 If chkIN3In(0) = False Then
                     ToolTip4.Active = True
-                    ToolTip4.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, IN3x, IN3y + 50, intTtpTime)
+                    ToolTip4.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, IN3x, IN3y + 50, intTtpTime)
                     chkIN3In(0) = True
                 End If
             Else
@@ -271,7 +271,7 @@ Partial Friend Class frmWL21HW
             If MouseX > IN4x And MouseX < IN4x + chkIN4(0).Size.Width And MouseY > IN4y And MouseY < IN4y + chkIN4(0).Size.Height Then
                 If chkIN4In(0) = False Then
                     ToolTip5.Active = True
-                    ToolTip5.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, IN4x, IN4y + 50, intTtpTime)
+                    ToolTip5.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, IN4x, IN4y + 50, intTtpTime)
                     chkIN4In(0) = True
                 End If
             Else
@@ -284,7 +284,7 @@ Partial Friend Class frmWL21HW
             If MouseX > IN5x And MouseX < IN5x + chkIN5(0).Size.Width And MouseY > IN5y And MouseY < IN5y + chkIN5(0).Size.Height Then
                 If chkIN5In(0) = False Then
                     ToolTip6.Active = True
-                    ToolTip6.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, IN5x, IN5y + 50, intTtpTime)
+                    ToolTip6.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, IN5x, IN5y + 50, intTtpTime)
                     chkIN5In(0) = True
                 End If
             Else
@@ -297,7 +297,7 @@ Partial Friend Class frmWL21HW
             If MouseX > IN6x And MouseX < IN6x + chkIN6(0).Size.Width And MouseY > IN6y And MouseY < IN6y + chkIN6(0).Size.Height Then
                 If chkIN6In(0) = False Then
                     ToolTip7.Active = True
-                    ToolTip7.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, IN6x, IN6y + 50, intTtpTime)
+                    ToolTip7.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, IN6x, IN6y + 50, intTtpTime)
                     chkIN6In(0) = True
                 End If
             Else
@@ -310,7 +310,7 @@ Partial Friend Class frmWL21HW
             If MouseX > IN7x And MouseX < IN7x + chkIN7(0).Size.Width And MouseY > IN7y And MouseY < IN7y + chkIN7(0).Size.Height Then
                 If chkIN7In(0) = False Then
                     ToolTip8.Active = True
-                    ToolTip8.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, IN7x, IN7y + 50, intTtpTime)
+                    ToolTip8.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, IN7x, IN7y + 50, intTtpTime)
                     chkIN7In(0) = True
                 End If
             Else
@@ -323,7 +323,7 @@ Partial Friend Class frmWL21HW
             If MouseX > IN8x And MouseX < IN8x + chkIN8(0).Size.Width And MouseY > IN8y And MouseY < IN8y + chkIN8(0).Size.Height Then
                 If chkIN8In(0) = False Then
                     ToolTip9.Active = True
-                    ToolTip9.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, IN8x, IN8y + 50, intTtpTime)
+                    ToolTip9.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, IN8x, IN8y + 50, intTtpTime)
                     chkIN8In(0) = True
                 End If
             Else
@@ -339,7 +339,7 @@ Partial Friend Class frmWL21HW
             If MouseX > Zen1x And MouseX < Zen1x + chkZenOrTei(0).Size.Width And MouseY > Zen1y And MouseY < Zen1y + chkZenOrTei(0).Size.Height Then
                 If chkZenOrTeiIn(0) = False Then
                     ToolTip10.Active = True
-                    ToolTip10.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & "全解除時に通報する場合はチェックしてください。", Me, Zen1x, Zen1y + 50, intTtpTime)
+                    ToolTip10.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & TTP_ZENKAIJOCHK, Me, Zen1x, Zen1y + 50, intTtpTime)
                     chkZenOrTeiIn(0) = True
                 End If
             Else
@@ -353,7 +353,7 @@ Partial Friend Class frmWL21HW
             If MouseX > Tei1x And MouseX < Tei1x + chkTeihuku(0).Size.Width And MouseY > Tei1y And MouseY < Tei1y + chkTeihuku(0).Size.Height Then
                 If chkTeihukuIN(0) = False Then
                     ToolTip11.Active = True
-                    ToolTip11.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & "停電復電時に通報する場合はチェックしてください。", Me, Tei1x, Tei1y + 50, intTtpTime)
+                    ToolTip11.Show("通報先１の電話番号が設定されているときに有効です。" & vbCrLf & TTP_TEIHUKUCHK, Me, Tei1x, Tei1y + 50, intTtpTime)
                     chkTeihukuIN(0) = True
                 End If
             Else

@@ -59,7 +59,7 @@ Partial Friend Class frmWL21HW
 					ToolTip2.Active = True
 					' The hint appears 50 pixels below the box's top edge, in Me's client
 					' coordinates.
-					ToolTip2.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, X, Y + 50, intTtpTime)
+					ToolTip2.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, X, Y + 50, intTtpTime)
 					chkIN1In(1) = True
 				End If
 			Else
@@ -77,7 +77,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X1 And M_X < X1 + chkIN2(1).Size.Width And M_Y > Y1 And M_Y < Y1 + chkIN2(1).Size.Height Then
 				If chkIN2In(1) = False Then
 					ToolTip3.Active = True
-					ToolTip3.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, X1, Y1 + 50, intTtpTime)
+					ToolTip3.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, X1, Y1 + 50, intTtpTime)
 					chkIN2In(1) = True
 				End If
 			Else
@@ -90,7 +90,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X2 And M_X < X2 + chkIN3(1).Size.Width And M_Y > Y2 And M_Y < Y2 + chkIN3(1).Size.Height Then
 				If chkIN3In(1) = False Then
 					ToolTip4.Active = True
-					ToolTip4.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, X2, Y2 + 50, intTtpTime)
+					ToolTip4.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, X2, Y2 + 50, intTtpTime)
 					chkIN3In(1) = True
 				End If
 			Else
@@ -103,7 +103,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X3 And M_X < X3 + chkIN4(1).Size.Width And M_Y > Y3 And M_Y < Y3 + chkIN4(1).Size.Height Then
 				If chkIN4In(1) = False Then
 					ToolTip5.Active = True
-					ToolTip5.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, X3, Y3 + 50, intTtpTime)
+					ToolTip5.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, X3, Y3 + 50, intTtpTime)
 					chkIN4In(1) = True
 				End If
 			Else
@@ -116,7 +116,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X4 And M_X < X4 + chkIN5(1).Size.Width And M_Y > Y4 And M_Y < Y4 + chkIN5(1).Size.Height Then
 				If chkIN5In(1) = False Then
 					ToolTip6.Active = True
-					ToolTip6.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, X4, Y4 + 50, intTtpTime)
+					ToolTip6.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, X4, Y4 + 50, intTtpTime)
 					chkIN5In(1) = True
 				End If
 			Else
@@ -129,7 +129,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X5 And M_X < X5 + chkIN6(1).Size.Width And M_Y > Y5 And M_Y < Y5 + chkIN6(1).Size.Height Then
 				If chkIN6In(1) = False Then
 					ToolTip7.Active = True
-					ToolTip7.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, X5, Y5 + 50, intTtpTime)
+					ToolTip7.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, X5, Y5 + 50, intTtpTime)
 					chkIN6In(1) = True
 				End If
 			Else
@@ -142,7 +142,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X6 And M_X < X6 + chkIN7(1).Size.Width And M_Y > Y6 And M_Y < Y6 + chkIN7(1).Size.Height Then
 				If chkIN7In(1) = False Then
 					ToolTip8.Active = True
-					ToolTip8.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, X6, Y6 + 50, intTtpTime)
+					ToolTip8.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, X6, Y6 + 50, intTtpTime)
 					chkIN7In(1) = True
 				End If
 			Else
@@ -155,7 +155,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X7 And M_X < X7 + chkIN8(1).Size.Width And M_Y > Y7 And M_Y < Y7 + chkIN8(1).Size.Height Then
 				If chkIN8In(1) = False Then
 					ToolTip9.Active = True
-					ToolTip9.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, X7, Y7 + 50, intTtpTime)
+					ToolTip9.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, X7, Y7 + 50, intTtpTime)
 					chkIN8In(1) = True
 				End If
 			Else
@@ -168,7 +168,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X8 And M_X < X8 + chkZenOrTei(1).Size.Width And M_Y > Y8 And M_Y < Y8 + chkZenOrTei(1).Size.Height Then
 				If chkZenOrTeiIn(1) = False Then
 					ToolTip10.Active = True
-					ToolTip10.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & "全解除時に通報する場合はチェックしてください。", Me, X8, Y8 + 50, intTtpTime)
+					ToolTip10.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & TTP_ZENKAIJOCHK, Me, X8, Y8 + 50, intTtpTime)
 					chkZenOrTeiIn(1) = True
 				End If
 			Else
@@ -181,7 +181,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X9 And M_X < X9 + chkTeihuku(1).Size.Width And M_Y > Y9 And M_Y < Y9 + chkTeihuku(1).Size.Height Then
 				If chkTeihukuIN(1) = False Then
 					ToolTip11.Active = True
-					ToolTip11.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & "停電復電時に通報する場合はチェックしてください。", Me, X9, Y9 + 50, intTtpTime)
+					ToolTip11.Show("通報先２の電話番号が設定されているときに有効です。" & vbCrLf & TTP_TEIHUKUCHK, Me, X9, Y9 + 50, intTtpTime)
 					chkTeihukuIN(1) = True
 				End If
 			Else
@@ -262,7 +262,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X And M_X < X + chkIN1(2).Size.Width And M_Y > Y And M_Y < Y + chkIN1(2).Size.Height Then
 				If chkIN1In(2) = False Then
 					ToolTip2.Active = True
-					ToolTip2.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, X, Y + 50, intTtpTime)
+					ToolTip2.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, X, Y + 50, intTtpTime)
 					chkIN1In(2) = True
 				End If
 			Else
@@ -275,7 +275,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X1 And M_X < X1 + chkIN2(2).Size.Width And M_Y > Y1 And M_Y < Y1 + chkIN2(2).Size.Height Then
 				If chkIN2In(2) = False Then
 					ToolTip3.Active = True
-					ToolTip3.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, X1, Y1 + 50, intTtpTime)
+					ToolTip3.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, X1, Y1 + 50, intTtpTime)
 					chkIN2In(2) = True
 				End If
 			Else
@@ -288,7 +288,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X2 And M_X < X2 + chkIN3(2).Size.Width And M_Y > Y2 And M_Y < Y2 + chkIN3(2).Size.Height Then
 				If chkIN3In(2) = False Then
 					ToolTip4.Active = True
-					ToolTip4.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, X2, Y2 + 50, intTtpTime)
+					ToolTip4.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, X2, Y2 + 50, intTtpTime)
 					chkIN3In(2) = True
 				End If
 			Else
@@ -301,7 +301,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X3 And M_X < X3 + chkIN4(2).Size.Width And M_Y > Y3 And M_Y < Y3 + chkIN4(2).Size.Height Then
 				If chkIN4In(2) = False Then
 					ToolTip5.Active = True
-					ToolTip5.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, X3, Y3 + 50, intTtpTime)
+					ToolTip5.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, X3, Y3 + 50, intTtpTime)
 					chkIN4In(2) = True
 				End If
 			Else
@@ -314,7 +314,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X4 And M_X < X4 + chkIN5(2).Size.Width And M_Y > Y4 And M_Y < Y4 + chkIN5(2).Size.Height Then
 				If chkIN5In(2) = False Then
 					ToolTip6.Active = True
-					ToolTip6.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, X4, Y4 + 50, intTtpTime)
+					ToolTip6.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, X4, Y4 + 50, intTtpTime)
 					chkIN5In(2) = True
 				End If
 			Else
@@ -327,7 +327,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X5 And M_X < X5 + chkIN6(2).Size.Width And M_Y > Y5 And M_Y < Y5 + chkIN6(2).Size.Height Then
 				If chkIN6In(2) = False Then
 					ToolTip7.Active = True
-					ToolTip7.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, X5, Y5 + 50, intTtpTime)
+					ToolTip7.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, X5, Y5 + 50, intTtpTime)
 					chkIN6In(2) = True
 				End If
 			Else
@@ -340,7 +340,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X6 And M_X < X6 + chkIN7(2).Size.Width And M_Y > Y6 And M_Y < Y6 + chkIN7(2).Size.Height Then
 				If chkIN7In(2) = False Then
 					ToolTip8.Active = True
-					ToolTip8.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, X6, Y6 + 50, intTtpTime)
+					ToolTip8.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, X6, Y6 + 50, intTtpTime)
 					chkIN7In(2) = True
 				End If
 			Else
@@ -353,7 +353,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X7 And M_X < X7 + chkIN8(2).Size.Width And M_Y > Y7 And M_Y < Y7 + chkIN8(2).Size.Height Then
 				If chkIN8In(2) = False Then
 					ToolTip9.Active = True
-					ToolTip9.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, X7, Y7 + 50, intTtpTime)
+					ToolTip9.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, X7, Y7 + 50, intTtpTime)
 					chkIN8In(2) = True
 				End If
 			Else
@@ -366,7 +366,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X8 And M_X < X8 + chkZenOrTei(2).Size.Width And M_Y > Y8 And M_Y < Y8 + chkZenOrTei(2).Size.Height Then
 				If chkZenOrTeiIn(2) = False Then
 					ToolTip10.Active = True
-					ToolTip10.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & "全解除時に通報する場合はチェックしてください。", Me, X8, Y8 + 50, intTtpTime)
+					ToolTip10.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & TTP_ZENKAIJOCHK, Me, X8, Y8 + 50, intTtpTime)
 					chkZenOrTeiIn(2) = True
 				End If
 			Else
@@ -379,7 +379,7 @@ Partial Friend Class frmWL21HW
 			If M_X > X9 And M_X < X9 + chkTeihuku(2).Size.Width And M_Y > Y9 And M_Y < Y9 + chkTeihuku(2).Size.Height Then
 				If chkTeihukuIN(2) = False Then
 					ToolTip11.Active = True
-					ToolTip11.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & "停電復電時に通報する場合はチェックしてください。", Me, X9, Y9 + 50, intTtpTime)
+					ToolTip11.Show("通報先３の電話番号が設定されているときに有効です。" & vbCrLf & TTP_TEIHUKUCHK, Me, X9, Y9 + 50, intTtpTime)
 					chkTeihukuIN(2) = True
 				End If
 			Else

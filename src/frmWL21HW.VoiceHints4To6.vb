@@ -89,7 +89,7 @@ Partial Friend Class frmWL21HW
 					ToolTip2.Active = True
 					' The hint appears at the checkbox's left edge, 50 pixels below its top, and
 					' Show closes it after intTtpTime milliseconds.
-					ToolTip2.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x1, y1 + 50, intTtpTime)
+					ToolTip2.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x1, y1 + 50, intTtpTime)
 					' Marks the hint as shown, so later moves inside the same checkbox do not call
 					' Show again and restart it.
 					chkIN1In(3) = True
@@ -112,7 +112,7 @@ Partial Friend Class frmWL21HW
 				'まだツールチップで表示していない場合
 				If chkIN2In(3) = False Then
 					ToolTip3.Active = True
-					ToolTip3.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x2, y2 + 50, intTtpTime)
+					ToolTip3.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x2, y2 + 50, intTtpTime)
 					chkIN2In(3) = True
 				End If
 			Else
@@ -130,7 +130,7 @@ Partial Friend Class frmWL21HW
 				'まだツールチップで表示していない場合
 				If chkIN3In(3) = False Then
 					ToolTip4.Active = True
-					ToolTip4.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x3, y3 + 50, intTtpTime)
+					ToolTip4.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x3, y3 + 50, intTtpTime)
 					chkIN3In(3) = True
 				End If
 			Else
@@ -148,7 +148,7 @@ Partial Friend Class frmWL21HW
 				'まだツールチップで表示していない場合
 				If chkIN4In(3) = False Then
 					ToolTip5.Active = True
-					ToolTip5.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x4, y4 + 50, intTtpTime)
+					ToolTip5.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x4, y4 + 50, intTtpTime)
 					chkIN4In(3) = True
 				End If
 			Else
@@ -166,7 +166,7 @@ Partial Friend Class frmWL21HW
 				'まだツールチップで表示していない場合
 				If chkIN5In(3) = False Then
 					ToolTip6.Active = True
-					ToolTip6.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x5, y5 + 50, intTtpTime)
+					ToolTip6.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x5, y5 + 50, intTtpTime)
 					chkIN5In(3) = True
 				End If
 			Else
@@ -183,7 +183,7 @@ Partial Friend Class frmWL21HW
 				'まだツールチップで表示していない場合
 				If chkIN6In(3) = False Then
 					ToolTip7.Active = True
-					ToolTip7.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x6, y6 + 50, intTtpTime)
+					ToolTip7.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x6, y6 + 50, intTtpTime)
 					chkIN6In(3) = True
 				End If
 			Else
@@ -200,7 +200,7 @@ Partial Friend Class frmWL21HW
 				'まだツールチップで表示していない場合
 				If chkIN7In(3) = False Then
 					ToolTip8.Active = True
-					ToolTip8.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x7, y7 + 50, intTtpTime)
+					ToolTip8.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x7, y7 + 50, intTtpTime)
 					chkIN7In(3) = True
 				End If
 			Else
@@ -217,7 +217,7 @@ Partial Friend Class frmWL21HW
 				'まだツールチップで表示していない場合
 				If chkIN8In(3) = False Then
 					ToolTip9.Active = True
-					ToolTip9.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x8, y8 + 50, intTtpTime)
+					ToolTip9.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x8, y8 + 50, intTtpTime)
 					chkIN8In(3) = True
 				End If
 			Else
@@ -238,7 +238,7 @@ Partial Friend Class frmWL21HW
 					ToolTip10.Active = True
 					' The position and duration match the input hints; only the second line of
 					' text differs.
-					ToolTip10.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & "全解除時に通報する場合はチェックしてください。", Me, x11, y11 + 50, intTtpTime)
+					ToolTip10.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & TTP_ZENKAIJOCHK, Me, x11, y11 + 50, intTtpTime)
 					chkZenOrTeiIn(3) = True
 				End If
 			Else
@@ -256,7 +256,7 @@ Partial Friend Class frmWL21HW
 				'まだツールチップで表示していない場合
 				If chkTeihukuIN(3) = False Then
 					ToolTip11.Active = True
-					ToolTip11.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & "停電復電時に通報する場合はチェックしてください。", Me, x12, y12 + 50, intTtpTime)
+					ToolTip11.Show("通報先４の電話番号が設定されているときに有効です。" & vbCrLf & TTP_TEIHUKUCHK, Me, x12, y12 + 50, intTtpTime)
 					chkTeihukuIN(3) = True
 				End If
 			Else
@@ -375,7 +375,7 @@ Partial Friend Class frmWL21HW
 					ToolTip2.Active = True
 					' The ToolTip is the same one destination 4 uses for this input, so this call
 					' replaces any hint that ToolTip still shows.
-					ToolTip2.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x1, y1 + 50, intTtpTime)
+					ToolTip2.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x1, y1 + 50, intTtpTime)
 					' The flag at index 4 tracks only destination 5, so destination 4's flag for
 					' the same input is unaffected.
 					chkIN1In(4) = True
@@ -394,7 +394,7 @@ Partial Friend Class frmWL21HW
 				'まだツールチップで表示していない場合
 				If chkIN2In(4) = False Then
 					ToolTip3.Active = True
-					ToolTip3.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x2, y2 + 50, intTtpTime)
+					ToolTip3.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x2, y2 + 50, intTtpTime)
 					chkIN2In(4) = True
 				End If
 			Else
@@ -412,7 +412,7 @@ Partial Friend Class frmWL21HW
 				'まだツールチップで表示していない場合
 				If chkIN3In(4) = False Then
 					ToolTip4.Active = True
-					ToolTip4.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x3, y3 + 50, intTtpTime)
+					ToolTip4.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x3, y3 + 50, intTtpTime)
 					chkIN3In(4) = True
 				End If
 			Else
@@ -430,7 +430,7 @@ Partial Friend Class frmWL21HW
 				'まだツールチップで表示していない場合
 				If chkIN4In(4) = False Then
 					ToolTip5.Active = True
-					ToolTip5.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x4, y4 + 50, intTtpTime)
+					ToolTip5.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x4, y4 + 50, intTtpTime)
 					chkIN4In(4) = True
 				End If
 			Else
@@ -448,7 +448,7 @@ Partial Friend Class frmWL21HW
 				'まだツールチップで表示していない場合
 				If chkIN5In(4) = False Then
 					ToolTip6.Active = True
-					ToolTip6.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x5, y5 + 50, intTtpTime)
+					ToolTip6.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x5, y5 + 50, intTtpTime)
 					chkIN5In(4) = True
 				End If
 			Else
@@ -465,7 +465,7 @@ Partial Friend Class frmWL21HW
 				'まだツールチップで表示していない場合
 				If chkIN6In(4) = False Then
 					ToolTip7.Active = True
-					ToolTip7.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x6, y6 + 50, intTtpTime)
+					ToolTip7.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x6, y6 + 50, intTtpTime)
 					chkIN6In(4) = True
 				End If
 			Else
@@ -482,7 +482,7 @@ Partial Friend Class frmWL21HW
 				'まだツールチップで表示していない場合
 				If chkIN7In(4) = False Then
 					ToolTip8.Active = True
-					ToolTip8.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x7, y7 + 50, intTtpTime)
+					ToolTip8.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x7, y7 + 50, intTtpTime)
 					chkIN7In(4) = True
 				End If
 			Else
@@ -499,7 +499,7 @@ Partial Friend Class frmWL21HW
 				'まだツールチップで表示していない場合
 				If chkIN8In(4) = False Then
 					ToolTip9.Active = True
-					ToolTip9.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, x8, y8 + 50, intTtpTime)
+					ToolTip9.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & TTP_INCHK, Me, x8, y8 + 50, intTtpTime)
 					chkIN8In(4) = True
 				End If
 			Else
@@ -518,7 +518,7 @@ Partial Friend Class frmWL21HW
 				'まだツールチップで表示していない場合
 				If chkZenOrTeiIn(4) = False Then
 					ToolTip10.Active = True
-					ToolTip10.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & "全解除時に通報する場合はチェックしてください。", Me, x11, y11 + 50, intTtpTime)
+					ToolTip10.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & TTP_ZENKAIJOCHK, Me, x11, y11 + 50, intTtpTime)
 					chkZenOrTeiIn(4) = True
 				End If
 			Else
@@ -536,7 +536,7 @@ Partial Friend Class frmWL21HW
 				'まだツールチップで表示していない場合
 				If chkTeihukuIN(4) = False Then
 					ToolTip11.Active = True
-					ToolTip11.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & "停電復電時に通報する場合はチェックしてください。", Me, x12, y12 + 50, intTtpTime)
+					ToolTip11.Show("通報先５の電話番号が設定されているときに有効です。" & vbCrLf & TTP_TEIHUKUCHK, Me, x12, y12 + 50, intTtpTime)
 					chkTeihukuIN(4) = True
 				End If
 			Else

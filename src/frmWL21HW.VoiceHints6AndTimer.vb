@@ -71,7 +71,7 @@ Partial Friend Class frmWL21HW
 					ToolTip2.Active = True
 					' The tooltip appears 50 pixels below the checkbox's top-left corner and stays
 					' for intTtpTime milliseconds.
-					ToolTip2.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + "チェックされた入力を監視し通報します。", _
+					ToolTip2.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + TTP_INCHK, _
 							Me, intChkIN1PosX, intChkIN1PosY + 50, intTtpTime)
 					chkIN1In(5) = True
 				End If
@@ -91,7 +91,7 @@ Partial Friend Class frmWL21HW
 				And intPosNowY > intChkIN2PosY And intPosNowY < (intChkIN2PosY + chkIN2(5).Size.Height) Then
 				If Not chkIN2In(5) Then
 					ToolTip3.Active = True
-					ToolTip3.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + "チェックされた入力を監視し通報します。", _
+					ToolTip3.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + TTP_INCHK, _
 							Me, intChkIN2PosX, intChkIN2PosY + 50, intTtpTime)
 				End If
 				chkIN2In(5) = True
@@ -108,7 +108,7 @@ Partial Friend Class frmWL21HW
 				And intPosNowY > intChkIN3PosY And intPosNowY < (intChkIN3PosY + chkIN3(5).Size.Height) Then
 				If Not chkIN3In(5) Then
 					ToolTip4.Active = True
-					ToolTip4.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + "チェックされた入力を監視し通報します。", _
+					ToolTip4.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + TTP_INCHK, _
 							Me, intChkIN3PosX, intChkIN3PosY + 50, intTtpTime)
 					chkIN3In(5) = True
 				End If
@@ -125,7 +125,7 @@ Partial Friend Class frmWL21HW
 				And intPosNowY > intChkIN4PosY And intPosNowY < (intChkIN4PosY + chkIN4(5).Size.Height) Then
 				If Not chkIN4In(5) Then
 					ToolTip5.Active = True
-					ToolTip5.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + "チェックされた入力を監視し通報します。", _
+					ToolTip5.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + TTP_INCHK, _
 							Me, intChkIN4PosX, intChkIN4PosY + 50, intTtpTime)
 					chkIN4In(5) = True
 				End If
@@ -142,7 +142,7 @@ Partial Friend Class frmWL21HW
 				And intPosNowY > intChkIN5PosY And intPosNowY < (intChkIN5PosY + chkIN5(5).Size.Height) Then
 				If Not chkIN5In(5) Then
 					ToolTip6.Active = True
-					ToolTip6.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + "チェックされた入力を監視し通報します。", _
+					ToolTip6.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + TTP_INCHK, _
 							Me, intChkIN5PosX, intChkIN5PosY + 50, intTtpTime)
 					chkIN5In(5) = True
 				End If
@@ -159,7 +159,7 @@ Partial Friend Class frmWL21HW
 				And intPosNowY > intChkIN6PosY And intPosNowY < (intChkIN6PosY + chkIN6(5).Size.Height) Then
 				If Not chkIN6In(5) Then
 					ToolTip7.Active = True
-					ToolTip7.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + "チェックされた入力を監視し通報します。", _
+					ToolTip7.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + TTP_INCHK, _
 							Me, intChkIN6PosX, intChkIN6PosY + 50, intTtpTime)
 					chkIN6In(5) = True
 				End If
@@ -176,7 +176,7 @@ Partial Friend Class frmWL21HW
 				And intPosNowY > intChkIN7PosY And intPosNowY < (intChkIN7PosY + chkIN7(5).Size.Height) Then
 				If Not chkIN7In(5) Then
 					ToolTip8.Active = True
-					ToolTip8.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + "チェックされた入力を監視し通報します。", _
+					ToolTip8.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + TTP_INCHK, _
 							Me, intChkIN7PosX, intChkIN7PosY + 50, intTtpTime)
 					chkIN7In(5) = True
 				End If
@@ -193,7 +193,7 @@ Partial Friend Class frmWL21HW
 				And intPosNowY > intChkIN8PosY And intPosNowY < (intChkIN8PosY + chkIN8(5).Size.Height) Then
 				If Not chkIN8In(5) Then
 					ToolTip9.Active = True
-					ToolTip9.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + "チェックされた入力を監視し通報します。", _
+					ToolTip9.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + TTP_INCHK, _
 							Me, intChkIN8PosX, intChkIN8PosY + 50, intTtpTime)
 					chkIN8In(5) = True
 				End If
@@ -211,7 +211,7 @@ Partial Friend Class frmWL21HW
 				And intPosNowY > intChkZenOrTeiPosY And intPosNowY < (intChkZenOrTeiPosY + chkZenOrTei(5).Size.Height) Then
 				If Not chkZenOrTeiIn(5) Then
 					ToolTip10.Active = True
-					ToolTip10.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + "全解除時に通報する場合はチェックしてください。", _
+					ToolTip10.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + TTP_ZENKAIJOCHK, _
 							Me, intChkZenOrTeiPosX, intChkZenOrTeiPosY + 50, intTtpTime)
 					chkZenOrTeiIn(5) = True
 				End If
@@ -228,7 +228,7 @@ Partial Friend Class frmWL21HW
 				And intPosNowY > intTeihukuPosY And intPosNowY < (intTeihukuPosY + chkTeihuku(5).Size.Height) Then
 				If Not chkTeihukuIN(5) Then
 					ToolTip11.Active = True
-					ToolTip11.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + "停電復電時に通報する場合はチェックしてください。", _
+					ToolTip11.Show("通報先６の電話番号が設定されているときに有効です。" + vbCrLf + TTP_TEIHUKUCHK, _
 							Me, intTeihukuPosX, intTeihukuPosY + 50, intTtpTime)
 					chkTeihukuIN(5) = True
 				End If

@@ -99,7 +99,7 @@ ClearSysLogFile_Err:
 
         Call WriteSysLogMsg(strMsg)
 
-        Call MsgBox(strMsg, MsgBoxStyle.Exclamation, "WL21N設定")
+        Call MsgBox(strMsg, MsgBoxStyle.Exclamation, APPLICATION_TITLE)
 
     End Sub
 

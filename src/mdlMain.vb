@@ -11,9 +11,6 @@ Module mdlMain
     Public Const G_OEM_DEVNAME As String = "株式会社サンプル電機"
     Public Const G_OEM_VER As String = "V1.03 2016/03/07 版"
 
-    ''' <summary>
-    ''' Main builds the log path with the literal "21HWLOG.txt", not with this constant.
-    ''' </summary>
     Public Const G_LOGTXTF_NAME As String = "21HWLOG.txt"
 
     '転送フレームコード
@@ -73,28 +70,24 @@ Module mdlMain
         End If
 
         '21HWLOG　無い場合はつくる
-        If File.Exists(My.Application.Info.DirectoryPath.ToString & "\21HWLOG.txt") = True Then
+        If File.Exists(My.Application.Info.DirectoryPath & "\" & G_LOGTXTF_NAME) = True Then
         Else
-            Using fs As System.IO.FileStream = System.IO.File.Create(My.Application.Info.DirectoryPath.ToString & "\21HWLOG.txt")
+            Using fs As System.IO.FileStream = System.IO.File.Create(My.Application.Info.DirectoryPath & "\" & G_LOGTXTF_NAME)
             End Using
         End If
 
         '21HWLOGへの追記方法
-        Dim filePath As String = My.Application.Info.DirectoryPath.ToString & "\21HWLOG.txt"          'ファイルへのパス
+        Dim filePath As String = My.Application.Info.DirectoryPath & "\" & G_LOGTXTF_NAME          'ファイルへのパス
         ' Code page 932 is Shift-JIS, so the Japanese log text is written in that encoding.
         Dim enc As System.Text.Encoding = System.Text.Encoding.GetEncoding(932)                      'ファイルへの書き込みエンコーディング
-        ' NOW shadows the Now function inside Main. The version text in the log line is literal
-        ' and does not follow G_OEM_VER.
-        Dim NOW As DateTime
-        NOW = DateTime.Now
         'ファイルへの追記
-        System.IO.File.AppendAllText(filePath, NOW.ToString & vbCrLf & "WhiteLock21HW V1.03 2016/03/07 版起動" & vbCrLf, enc)
+        System.IO.File.AppendAllText(filePath, Now.ToString & vbCrLf & G_OEM_SNAME_21HW & " " & G_OEM_VER & "起動" & vbCrLf, enc)
         '21HWLOG　追記
 
 
 		useComNo = -1
 
-		G_intEditWlType = 5
+		G_intEditWlType = WL21HWA
 
         ' ShowDialog blocks until the form closes; the cursor is reset only after that.
         Call frmWL21HW.ShowDialog()

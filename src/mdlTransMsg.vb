@@ -29,7 +29,7 @@ Module mdlTransMsg
 		ini.Read()
 
 		'フリーメッセージコード
-		ini.Section = "フリーメッセージコード"
+		ini.Section = GSTR_FREE_MESSAGE_SECTION
 		G_slstFreeMes = New CStringList
 		G_slstFreeDisp = New CStringList
 		' Duplicates is set to dupError on both lists, so within a section a character is expected
@@ -78,7 +78,7 @@ Module mdlTransMsg
 		G_slstFreeDisp.Sorted = True
 
 		'拡張フリーメッセージコード
-		ini.Section = "拡張フリーメッセージコード"
+		ini.Section = GSTR_EXFREE_MESSAGE_SECTION
 		G_slstExFreeMes = New CStringList
 		G_slstExFreeDisp = New CStringList
 		G_slstExFreeMes.Duplicates = CStringList.TDuplicates.dupError 'リストは重複を許可しない
