@@ -2,8 +2,6 @@ Option Strict Off
 Option Explicit On
 Partial Friend Class frmWL21HW
     Inherits System.Windows.Forms.Form
-#Region "Windows フォーム デザイナで生成されたコード "
-#End Region 
 	Private Sub ReadFileHistory()
 		Dim i As Short
 		Dim objCLS_Ini As New Cls_Ini

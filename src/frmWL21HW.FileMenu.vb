@@ -380,7 +380,7 @@ Partial Friend Class frmWL21HW
 		' The function stays False on a failed read and on the error path.
 		DoFileOpen = False
 		
-        rc = ReadConfigFile(sFile, CInt(Me.Handle.ToInt32))
+        rc = ReadConfigFile(sFile, Me.Handle.ToInt32)
         If rc <> -1 Then
             G_strEditFileName = sFile
             G_intEditWlType = udtWL21HWNowCfg.intWlType
@@ -451,7 +451,7 @@ Err_Renamed:
 		
         ' SaveConfigFile returns 0 on success. On failure, the file name, title, Old copy and
         ' history are left unchanged.
-        If 0 = SaveConfigFile(sFile, False, CInt(Me.Handle.ToInt32)) Then
+        If 0 = SaveConfigFile(sFile, False, Me.Handle.ToInt32) Then
 			' ファイル名変更
 			G_strEditFileName = dlgFileActionOpen.FileName
 			SetTitleBar()
@@ -552,7 +552,7 @@ Err_Renamed:
 			
 			Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 			
-            If 0 = SaveConfigFile(G_strEditFileName, True, CInt(Me.Handle.ToInt32)) Then
+            If 0 = SaveConfigFile(G_strEditFileName, True, Me.Handle.ToInt32) Then
                 WL21HWCfgCopy(udtWL21HWNowCfg, udtWL21HWOldCfg)
             End If
         End If

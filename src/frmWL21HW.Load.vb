@@ -914,7 +914,7 @@ Partial Friend Class frmWL21HW
         '------------------------------
         ' データ設定
         '------------------------------
-        udtWL21HWNowCfg.strTelNumbSMS(iTabIndex) = CType(txtTelNumSMS(iTabIndex - 1), TextBox).Text
+        udtWL21HWNowCfg.strTelNumbSMS(iTabIndex) = txtTelNumSMS(iTabIndex - 1).Text
         UpdateControls()
     End Sub
 

@@ -4,8 +4,6 @@ Option Explicit On
 Imports VB = Microsoft.VisualBasic
 Partial Friend Class frmWL21HW
     Inherits System.Windows.Forms.Form
-#Region "Windows フォーム デザイナで生成されたコード "
-#End Region
 
     ''' <summary>
     ''' A disabled CheckBox raises no mouse events of its own, so hovering is detected on the
